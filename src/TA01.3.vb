@@ -45,12 +45,12 @@ Partial Public Class TA01
         End Try
     End Sub
 
-    Private Sub TA01_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub TA01_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' This re-enables the menu entry for this screen once the form closes.
         MainMenu.NavTA01.Enabled = True
     End Sub
 
-    Private Sub TA01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TA01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         sqlconn.ConnectionString = GetSqlConnString()
 
         TbxDATE.Text = THDateNow()

@@ -1,0 +1,22 @@
+Imports System.Globalization
+
+Public Module DateFunction
+
+    ''' <summary>Today as Buddhist-era dd/MM/yyyy.</summary>
+    Public Function THDateNow() As String
+        Return Today.ToString("dd/MM/", CultureInfo.InvariantCulture) & (Today.Year + 543)
+    End Function
+
+    ''' <summary>
+    ''' Buddhist-era dd/MM/yyyy, with or without a time after it, to Gregorian yyyy-MM-dd with the
+    ''' time kept.
+    ''' </summary>
+    Public Function ThDate2DBDate(ByVal ThDate As String) As String
+        Dim parts() As String = ThDate.Trim.Split(New Char() {" "c}, 2)
+        Dim d() As String = parts(0).Split("/"c)
+        Dim DBDate As String = String.Format("{0:0000}-{1:00}-{2:00}", CInt(d(2)) - 543, CInt(d(1)), CInt(d(0)))
+        If parts.Length > 1 Then DBDate &= " " & parts(1).Trim
+        Return DBDate
+    End Function
+
+End Module

@@ -1,0 +1,7 @@
+#!/usr/bin/env bash
+# Builds the program, starts what it needs, then runs it under Mono.
+set -euo pipefail
+cd "$(dirname "$0")"
+export LANG=th_TH.UTF-8 MONO_IOMAP=all
+dotnet build src/MelnoFen.vbproj -nologo -v q
+exec mono src/bin/Debug/net48/MelnoFen.exe
