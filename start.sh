@@ -3,5 +3,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export LANG=th_TH.UTF-8 MONO_IOMAP=all
-dotnet build src/MelnoFen.vbproj -nologo -v q
-exec mono src/bin/Debug/net48/MelnoFen.exe
+dotnet build MelnoFen.slnx -nologo -v q
+trap './services.sh stop run' EXIT
+./services.sh start run
+mono src/bin/Debug/net48/MelnoFen.exe

@@ -25,7 +25,7 @@ Partial Public Class TA01
             & " " & vbTab & ", F10 AS SCAN_TIME5, F11 AS SCAN_TIME6, F12 AS SCAN_TIME7, F13 AS SCAN_TIME8 " & vbCrLf _
             & " " & vbTab & ", F14 AS SCAN_TIME9, F15 AS SCAN_TIME10, F16 AS SCAN_TIME11, F17 AS SCAN_TIME12 " & vbCrLf _
             & " " & vbTab & ", F18 AS SCAN_TIME13, F19 AS SCAN_TIME14, F20 AS SCAN_TIME15, F21 AS SCAN_TIME16 " & vbCrLf _
-            & " " & vbTab & ", F22 AS SCAN_TIME17, F23 AS SCAN_TIME18, F24 AS SCAN_TIME19, F24 AS SCAN_TIME20 " & vbCrLf _
+            & " " & vbTab & ", F22 AS SCAN_TIME17, F23 AS SCAN_TIME18, F24 AS SCAN_TIME19, F25 AS SCAN_TIME20 " & vbCrLf _
             & " From [Sheet1$] "
             objCommand = New OleDb.OleDbCommand(StrQuery, objExcelConnection)
             objExcelDataAdapter = New OleDb.OleDbDataAdapter(objCommand)

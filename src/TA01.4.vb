@@ -167,6 +167,9 @@ Partial Public Class TA01
                 GTbxSCAN_TIME6.Text = AdvBandedGridView1.GetFocusedRowCellValue("SCAN_TIME6").ToString
                 GTbxSCAN_IO6.Text = AdvBandedGridView1.GetFocusedRowCellValue("SCAN_IO6").ToString
 
+                GTbxSCAN_TIME7.Text = AdvBandedGridView1.GetFocusedRowCellValue("SCAN_TIME7").ToString
+                GTbxSCAN_IO7.Text = AdvBandedGridView1.GetFocusedRowCellValue("SCAN_IO7").ToString
+
                 Tbxcount1.Text = AdvBandedGridView1.GetFocusedRowCellValue("SCAN_COUNT1").ToString
                 Tbxcount2.Text = AdvBandedGridView1.GetFocusedRowCellValue("SCAN_COUNT2").ToString
                 Tbxcount3.Text = AdvBandedGridView1.GetFocusedRowCellValue("SCAN_COUNT3").ToString

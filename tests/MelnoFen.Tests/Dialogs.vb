@@ -24,6 +24,23 @@ Public Module Dialogs
         Return texts
     End Function
 
+    ''' <summary>Raises a control's Click as a user's click does; for the buttons that the form hides.</summary>
+    Public Sub Press(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs SQL with the parameters @p0, @p1, ... on the program's connection; returns its first result.</summary>
+    Public Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Dim table As New DataTable
+        Using adapter As New SqlClient.SqlDataAdapter(sql, GetSqlConnString())
+            For i As Integer = 0 To values.Length - 1
+                adapter.SelectCommand.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            adapter.Fill(table)
+        End Using
+        Return table
+    End Function
+
     ''' <summary>A new TA01, shown, with the given tab selected.</summary>
     Public Function OpenTA01(Optional ByVal tab As Integer = 0) As TA01
         Dim form As New TA01

@@ -1,0 +1,109 @@
+Public Class DatabaseTests
+
+    ''' <summary>A table as ReadExcelFile leaves it: text columns, the header row deleted.</summary>
+    Private Shared Function ExcelTable(ByVal ParamArray rows()() As String) As DataTable
+        Dim table As New DataTable
+        For Each name As String In {"PCODE", "USER_ID", "USER_NAME", "DEPARTMENT", "EVENT_TIME"}.Concat(Enumerable.Range(1, 20).Select(Function(n) "SCAN_TIME" & n))
+            table.Columns.Add(name)
+        Next
+        table.Rows.Add("รหัส", "ID", "ชื่อ", "แผนก", "วันที่")
+        For Each row() As String In rows
+            table.Rows.Add(row)
+        Next
+        table.Rows(0).Delete()
+        Return table
+    End Function
+
+    Private Shared Sub AddScans(ByVal pcode As String, ByVal ParamArray times() As String)
+        For Each time As String In times
+            Query("INSERT INTO AUTHEN_EVENT_LOG (BRANCH, PCODE, EVENT_TIME, USER_NAME) VALUES (@p0, @p1, @p2, @p3)", "1", pcode, time, "คน " & pcode)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ImportSendsTheDayAndTheNextAndShowsTheComputedRows()
+        Dim form As TA01 = OpenTA01()
+        form.TbxDATE.Text = "07/12/2569"
+        form.DataTable1 = ExcelTable(
+            {"T01", "101", "ทดสอบ หนึ่ง", "ผลิต", "07/12/2569", "07:55:00", "07:57:00", "12:00:00", "13:00:00", "18:10:00"},
+            {"T02", "102", "ทดสอบ สอง", "ผลิต", "07/12/2569 00:00:00", "20:30:00"},
+            {"T02", "102", "ทดสอบ สอง", "ผลิต", "08/12/2569", "05:40:00"},
+            {"T03", "103", "ทดสอบ สาม", "ผลิต", "09/12/2569", "08:00:00"})
+        Assert.Equal({"Import Completed. (Total 3 rows)"}, Answer(AddressOf form.BtnImport.PerformClick))
+        Assert.Same(form.XtraTabPage2, form.XtraTabControl1.SelectedTabPage)
+        Dim rows = form.DataTable2.Rows
+        Assert.Equal({"T01", "T02"}, rows.Cast(Of DataRow).Select(Function(r) r("PCODE")))
+        Assert.Equal({"ทดสอบ หนึ่ง", "DAY", "07:55:00", 2, 4, 1D, ""}, {rows(0)("PNAME"), rows(0)("SHIFT"), rows(0)("SCAN_TIME1"), rows(0)("SCAN_COUNT1"), rows(0)("SCANS"), rows(0)("OT1_HOUR"), rows(0)("STATUS_CODE")})
+        Assert.Equal({"NIGHT", #12/8/2026 5:40:00 AM#, 0.5D, "5"}, {rows(1)("SHIFT"), rows(1)("NEXT_DAY_TIME"), rows(1)("OT1_HOUR"), rows(1)("STATUS_CODE")})
+        Assert.Equal("สาย", form.GridControl2.Rows(1).Cells("STATUS_CODE").FormattedValue)
+        Assert.Equal(0, Query("SELECT COUNT(*) FROM AUTHEN_EVENT_LOG WHERE PCODE = @p0", "T03").Rows(0)(0))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ImportOfAnUnreadableEventTimeWritesNothing()
+        Dim form As TA01 = OpenTA01()
+        form.TbxDATE.Text = "10/12/2569"
+        form.DataTable1 = ExcelTable({"U01", "201", "ก", "ข", "10/12/2569", "08:00:00"}, {"U02", "202", "ค", "ง", "วันนี้", "08:00:00"})
+        Dim texts As List(Of String) = Answer(AddressOf form.BtnImport.PerformClick)
+        Assert.Single(texts)
+        Assert.DoesNotContain("Import Completed", texts(0))
+        Assert.Equal(0, Query("SELECT COUNT(*) FROM AUTHEN_EVENT_LOG WHERE PCODE IN (@p0, @p1)", "U01", "U02").Rows(0)(0))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ListEditUpdateRowAndSave()
+        Dim insert As String = "INSERT INTO CS_ATTENDANCE (BRANCH, SCAN_DATE, PCODE, PNAME, SCAN_TIME1, SCAN_IO1, SCAN_TIME7, SCAN_IO7, SCAN_COUNT7, " &
+            "OT1_HOUR, OT2_HOUR, OT3_HOUR, OT_PLUS, OFF_HOUR, STATUS_CODE) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, 0, 0, 0, 0, 0, @p9)"
+        Query(insert, "1", "2026-12-13", "L01", "ลูกจ้าง หนึ่ง", "2026-12-13 08:00:00", "IN", "2026-12-13 19:00:00", "IN", 1, "")
+        Query(insert, "1", "2026-12-13", "L02", "ลูกจ้าง สอง", "2026-12-13 07:50:00", "IN", DBNull.Value, DBNull.Value, DBNull.Value, "")
+        Dim form As TA01 = OpenTA01(1)
+        form.TbxDATE.Text = "13/12/2569"
+        form.BtnList.PerformClick()
+        Assert.Equal(2, form.DataTable2.Rows.Count)
+
+        form.GridControl2.CurrentCell = form.GridControl2.Rows(0).Cells(0)
+        form.BtnEdit.PerformClick()
+        Assert.Equal("19:00:00", form.GTbxSCAN_TIME7.Text)
+        form.GTbxOT1.Text = "1.5"
+        form.GLueStatus.EditValue = "19"
+        Assert.Equal({"บันทึกข้อมูลเรียบร้อยแล้ว"}, Answer(AddressOf form.BtnUpdateRow.PerformClick))
+        Dim row As DataRow = form.DataTable2.Rows(0)
+        Assert.Equal({1.5D, "19", "19:00:00"}, {row("OT1_HOUR"), row("STATUS_CODE"), row("SCAN_TIME7")})
+        Dim saved As DataRow = Query("SELECT OT1_HOUR, STATUS_CODE, SCAN_TIME7, HOLIDAY_FLAG, USER_ID FROM CS_ATTENDANCE WHERE PCODE = @p0", "L01").Rows(0)
+        Assert.Equal({1.5D, "19", #12/13/2026 7:00:00 PM#, "*", LoginUser}, saved.ItemArray)
+
+        form.DataTable2.Rows(1)("REMARK") = "ลากิจครึ่งวัน"
+        Assert.Equal({"บันทึกข้อมูลเรียบร้อยแล้ว โดยมีการแก้ไขทั้งสิ้น 2 แถว"}, Answer(Sub() Press(form.BtnSave)))
+        Assert.Equal("ลากิจครึ่งวัน", Query("SELECT REMARK FROM CS_ATTENDANCE WHERE PCODE = @p0", "L02").Rows(0)(0))
+        Assert.Equal(DataRowState.Unchanged, form.DataTable2.Rows(1).RowState)
+
+        form.TbxDATE.Text = ""
+        Assert.Equal({"กรุณากรอก Process Date ก่อนสั่งบันทึก"}, Answer(Sub() Press(form.BtnSave)))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReprocessFoldsScansAndSetsShiftOvertimeLatenessAndDayOff()
+        AddScans("R01", "2026-12-06 08:30:00", "2026-12-06 08:33:00", "2026-12-06 08:40:00", "2026-12-06 16:00:00")
+        AddScans("R02", "2026-12-06 19:50:00", "2026-12-07 06:15:00", "2026-12-07 13:00:00")
+        Query("INSERT INTO CS_ATTENDANCE (BRANCH, SCAN_DATE, PCODE) VALUES (@p0, @p1, @p2)", "1", "2026-12-06", "R99")
+        Dim form As TA01 = OpenTA01(1)
+        form.TbxDATE.Text = "06/12/2569"
+        Assert.Single(Answer(AddressOf form.BtnReprocess.PerformClick, DialogResult.Cancel))
+        Assert.Equal(0, form.DataTable2.Rows.Count)
+
+        Assert.Equal("ประมวลผลใหม่เรียบร้อยแล้ว", Answer(AddressOf form.BtnReprocess.PerformClick).Last)
+        Dim rows = form.DataTable2.Rows
+        Assert.Equal({"R01", "R02"}, rows.Cast(Of DataRow).Select(Function(r) r("PCODE")))
+        Assert.Equal({"DAY", 3, 2, 1, "IN", "OUT", "IN", 0D, "5", "*"}, {rows(0)("SHIFT"), rows(0)("SCANS"), rows(0)("SCAN_COUNT1"), rows(0)("SCAN_COUNT2"),
+            rows(0)("SCAN_IO1"), rows(0)("SCAN_IO2"), rows(0)("SCAN_IO3"), rows(0)("OT1_HOUR"), rows(0)("STATUS_CODE"), rows(0)("HOLIDAY_FLAG")})
+        Assert.Equal({"NIGHT", 1, #12/7/2026 6:15:00 AM#, 1D, ""}, {rows(1)("SHIFT"), rows(1)("SCANS"), rows(1)("NEXT_DAY_TIME"), rows(1)("OT1_HOUR"), rows(1)("STATUS_CODE")})
+
+        form.TbxDATE.Text = "31/02/2569"
+        Assert.Contains("2026-02-31", Answer(AddressOf form.BtnReprocess.PerformClick).Last)
+        form.Close()
+    End Sub
+
+End Class
