@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
 # Starts or stops what MelnoFen needs on this machine: MariaDB (127.0.0.1:3307) with the project's
-# database from db/, the SQL Server stand-in (127.0.0.1:1433) and the FTP server.
+# database from db/, the SQL Server stand-in (127.0.0.1:1433) and the FTP server that the program
+# names (ftp.sample-host.example, pointed at 127.0.0.1 in /etc/hosts), serving DIR/ftp.
 # Usage: services.sh start|stop DIR, where DIR keeps the data, the logs and the process ids.
 set -euo pipefail
 cd "$(dirname "$0")"
@@ -34,3 +35,9 @@ fi
 mono stubs/SqlServer/bin/Debug/net48/SqlServer.exe 1433 "Server=127.0.0.1;Port=3307" >"$dir/sqlserver.log" 2>&1 &
 echo $! >"$dir/sqlserver.pid"
 wait_for bash -c "echo >/dev/tcp/127.0.0.1/1433"
+
+grep -q "ftp.sample-host.example" /etc/hosts || echo "127.0.0.1 ftp.sample-host.example" >>/etc/hosts
+mkdir -p "$dir/ftp/httpdocs/CS_XML/PAYROLL"
+/usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 21 -w -d "$dir/ftp" -u ftpuser -P YOUR_FTP_PASSWORD >"$dir/ftp.log" 2>&1 &
+echo $! >"$dir/ftp.pid"
+wait_for bash -c "echo >/dev/tcp/127.0.0.1/21"

@@ -4,7 +4,8 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export LANG=th_TH.UTF-8 MONO_IOMAP=all
 dotnet build MelnoFen.slnx -nologo -v q
-run=$(mktemp -d)
+export MELNOFEN_RUN=$(mktemp -d)
+run=$MELNOFEN_RUN
 trap './services.sh stop "$run"' EXIT
 ./services.sh start "$run"
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')

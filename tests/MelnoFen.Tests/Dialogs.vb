@@ -2,7 +2,10 @@ Imports System.Reflection
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>Closes the modal message boxes that an action opens, and keeps their texts.</summary>
+''' <summary>
+''' Closes the modal message boxes that an action opens with the given reply, and keeps their texts;
+''' accepts a file dialog with the file name that it was given.
+''' </summary>
 Public Module Dialogs
 
     Public Function Answer(ByVal action As Action, Optional ByVal reply As DialogResult = DialogResult.OK) As List(Of String)
@@ -10,9 +13,13 @@ Public Module Dialogs
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
-                    texts.Add(CStr(box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
-                    box.DialogResult = reply
+                For Each box As Form In Application.OpenForms.Cast(Of Form).ToList
+                    If box.GetType.Name = "MessageBoxForm" Then
+                        texts.Add(CStr(box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                        box.DialogResult = reply
+                    ElseIf box.GetType.Name = "DialogForm" Then
+                        box.AcceptButton.PerformClick()
+                    End If
                 Next
             End Sub
         timer.Start()
