@@ -76,6 +76,13 @@ Public Class TA01Tests
         form.GridControl2.CurrentCell = form.GridControl2.Rows(0).Cells(0)
         Assert.Equal("", form.GTbxPCODE.Text)
         Assert.Equal(0, form.SplitContainer1.SplitterDistance)
+
+        form.BtnEdit.PerformClick()
+        Assert.Equal("A01", form.GTbxPCODE.Text)
+        form.GridControl2.Focus()
+        Press(form.GridControl2)
+        Assert.Equal("", form.GTbxPCODE.Text)
+        Assert.Equal(0, form.SplitContainer1.SplitterDistance)
         form.Close()
     End Sub
 
