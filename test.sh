@@ -2,7 +2,7 @@
 # Builds everything, starts what the tests need, and runs the tests under Xvfb and Mono.
 set -euo pipefail
 cd "$(dirname "$0")"
-export LANG=th_TH.UTF-8 MONO_IOMAP=all
+export LANG=th_TH.UTF-8 MONO_IOMAP=all FONTCONFIG_FILE=$PWD/fonts.conf
 dotnet build MelnoFen.slnx -nologo -v q
 export MELNOFEN_RUN=$(mktemp -d)
 run=$MELNOFEN_RUN

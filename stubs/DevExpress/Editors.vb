@@ -215,9 +215,25 @@ Namespace DevExpress.XtraEditors
     Public Class LabelControl
         Inherits Label
 
+        Private _autoSizeMode As LabelAutoSizeMode
+
+        Public Sub New()
+            AutoSize = True
+        End Sub
+
         Public ReadOnly Property Appearance As New AppearanceObject
-        Public Property AutoSizeMode As LabelAutoSizeMode
         Public Shadows Property BorderStyle As BorderStyles
+
+        ''' <summary>The label sizes itself to its text unless the mode is None.</summary>
+        Public Property AutoSizeMode As LabelAutoSizeMode
+            Get
+                Return _autoSizeMode
+            End Get
+            Set(ByVal value As LabelAutoSizeMode)
+                _autoSizeMode = value
+                AutoSize = value <> LabelAutoSizeMode.None
+            End Set
+        End Property
     End Class
 
     Public Class SimpleButton

@@ -67,6 +67,7 @@ Public Class TA01Tests
         Assert.Equal("A02", form.GTbxPCODE.Text)
         Assert.Equal("สาย", form.GLueStatus.Text)
         Assert.Equal("07:55:00", form.GTbxSCAN_TIME1.Text)
+        Assert.InRange(form.GTbxSCAN_TIME1.Bottom, 0, form.SplitContainer1.Panel1.ClientSize.Height)
         Assert.Equal("2", form.Tbxcount1.Text)
         form.BtnEdit.PerformClick()
         Assert.Equal(0, form.SplitContainer1.SplitterDistance)
