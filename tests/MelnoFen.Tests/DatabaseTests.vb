@@ -1,17 +1,28 @@
+Imports System.IO
+Imports NPOI.HSSF.UserModel
+
 Public Class DatabaseTests
 
-    ''' <summary>A table as ReadExcelFile leaves it: text columns, the header row deleted.</summary>
-    Private Shared Function ExcelTable(ByVal ParamArray rows()() As String) As DataTable
-        Dim table As New DataTable
-        For Each name As String In {"PCODE", "USER_ID", "USER_NAME", "DEPARTMENT", "EVENT_TIME"}.Concat(Enumerable.Range(1, 20).Select(Function(n) "SCAN_TIME" & n))
-            table.Columns.Add(name)
+    ''' <summary>
+    ''' Writes a scanner sheet: a header line, then the given rows (numbers as number cells), and
+    ''' browses TA01's Excel File to it through the open-file dialog; returns the dialog's messages.
+    ''' </summary>
+    Private Shared Function Browse(ByVal form As TA01, ByVal ParamArray rows()() As String) As List(Of String)
+        Dim book As New HSSFWorkbook
+        Dim sheet = book.CreateSheet("Sheet1")
+        Dim header() As String = {"รหัส", "ID", "ชื่อ", "แผนก", "วันที่"}.Concat(Enumerable.Range(1, 20).Select(Function(n) "เวลา " & n)).ToArray
+        For Each line() As String In {header}.Concat(rows)
+            Dim row = sheet.CreateRow(sheet.PhysicalNumberOfRows)
+            For c As Integer = 0 To line.Length - 1
+                Dim number As Double
+                If Double.TryParse(line(c), number) Then row.CreateCell(c).SetCellValue(number) Else row.CreateCell(c).SetCellValue(line(c))
+            Next
         Next
-        table.Rows.Add("รหัส", "ID", "ชื่อ", "แผนก", "วันที่")
-        For Each row() As String In rows
-            table.Rows.Add(row)
-        Next
-        table.Rows(0).Delete()
-        Return table
+        form.OpenFileDialog1.FileName = Path.Combine(Path.GetTempPath, Guid.NewGuid.ToString & ".xls")
+        Using stream As New FileStream(form.OpenFileDialog1.FileName, FileMode.Create)
+            book.Write(stream)
+        End Using
+        Return Answer(AddressOf form.BTbxExcelFile.Controls.OfType(Of Button).Single.PerformClick)
     End Function
 
     Private Shared Sub AddScans(ByVal pcode As String, ByVal ParamArray times() As String)
@@ -24,11 +35,17 @@ Public Class DatabaseTests
     Public Sub ImportSendsTheDayAndTheNextAndShowsTheComputedRows()
         Dim form As TA01 = OpenTA01()
         form.TbxDATE.Text = "07/12/2569"
-        form.DataTable1 = ExcelTable(
+        Assert.Empty(Browse(form,
             {"T01", "101", "ทดสอบ หนึ่ง", "ผลิต", "07/12/2569", "07:55:00", "07:57:00", "12:00:00", "13:00:00", "18:10:00"},
             {"T02", "102", "ทดสอบ สอง", "ผลิต", "07/12/2569 00:00:00", "20:30:00"},
             {"T02", "102", "ทดสอบ สอง", "ผลิต", "08/12/2569", "05:40:00"},
-            {"T03", "103", "ทดสอบ สาม", "ผลิต", "09/12/2569", "08:00:00"})
+            {"T03", "103", "ทดสอบ สาม", "ผลิต", "09/12/2569", "08:00:00"}))
+        Assert.Equal(form.OpenFileDialog1.FileName, form.BTbxExcelFile.Text)
+        Assert.Equal(DataRowState.Deleted, form.DataTable1.Rows(0).RowState)
+        Assert.Equal({"T01", "101", "07:55:00", "18:10:00"}, {form.GridControl1.Rows(0).Cells("PCODE").Value, form.GridControl1.Rows(0).Cells("USER_ID").Value,
+            form.GridControl1.Rows(0).Cells("SCAN_TIME1").Value, form.GridControl1.Rows(0).Cells("SCAN_TIME5").Value})
+        Assert.Equal(DBNull.Value, form.DataTable1.Rows(1)("SCAN_TIME6"))
+        Assert.Equal(4, form.GridControl1.Rows.Count)
         Assert.Equal({"Import Completed. (Total 3 rows)"}, Answer(AddressOf form.BtnImport.PerformClick))
         Assert.Same(form.XtraTabPage2, form.XtraTabControl1.SelectedTabPage)
         Dim rows = form.DataTable2.Rows
@@ -44,11 +61,23 @@ Public Class DatabaseTests
     Public Sub ImportOfAnUnreadableEventTimeWritesNothing()
         Dim form As TA01 = OpenTA01()
         form.TbxDATE.Text = "10/12/2569"
-        form.DataTable1 = ExcelTable({"U01", "201", "ก", "ข", "10/12/2569", "08:00:00"}, {"U02", "202", "ค", "ง", "วันนี้", "08:00:00"})
+        Browse(form, {"U01", "201", "ก", "ข", "10/12/2569", "08:00:00"}, {"U02", "202", "ค", "ง", "วันนี้", "08:00:00"})
         Dim texts As List(Of String) = Answer(AddressOf form.BtnImport.PerformClick)
         Assert.Single(texts)
         Assert.DoesNotContain("Import Completed", texts(0))
         Assert.Equal(0, Query("SELECT COUNT(*) FROM AUTHEN_EVENT_LOG WHERE PCODE IN (@p0, @p1)", "U01", "U02").Rows(0)(0))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BrowseOfAFileThatIsNotAWorkbookShowsAMessageAndKeepsTheTable()
+        Dim form As TA01 = OpenTA01()
+        Dim table As DataTable = form.DataTable1
+        form.OpenFileDialog1.FileName = Path.GetTempFileName
+        File.WriteAllText(form.OpenFileDialog1.FileName, "PCODE,EVENT_TIME")
+        Assert.Single(Answer(AddressOf form.BTbxExcelFile.Controls.OfType(Of Button).Single.PerformClick))
+        Assert.Same(table, form.DataTable1)
+        Assert.Equal(0, table.Rows.Count)
         form.Close()
     End Sub
 
