@@ -18,6 +18,9 @@ Partial Public Class TA01
             ' สังเกต Extended Properties=""Excel 8.0;HDR=Yes;IMEX=1   Extended Properties Excel บอกให้รู้ว่าใช้เวอร์ช่อนไหน Hdr = Yes คือ มีหัวคอลั่ม
             ' Imex หมายถึง Import หรือ Export
 
+            ' objdt is ByRef, so the caller's table is replaced by a new one before the file is
+            ' opened. If opening or reading fails, a message box appears and objdt stays empty.
+            objdt = New DataTable
             objExcelConnection.Open()
 
             StrQuery = " SELECT F1 AS PCODE, F2 AS USER_ID, F3 AS USER_NAME, F4 AS DEPARTMENT, F5 AS EVENT_TIME " & vbCrLf _
@@ -30,15 +33,12 @@ Partial Public Class TA01
             objCommand = New OleDb.OleDbCommand(StrQuery, objExcelConnection)
             objExcelDataAdapter = New OleDb.OleDbDataAdapter(objCommand)
 
-            ' objdt is ByRef, so the caller's table is replaced by a new one. If opening or
-            ' reading fails first, only a message box appears and objdt keeps what it held before.
-            objdt = New DataTable
             objExcelDataAdapter.Fill(objdt)
-            objExcelConnection.Close()
 
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            objExcelConnection.Close()
             objExcelConnection = Nothing
             objExcelDataAdapter = Nothing
             objCommand = Nothing

@@ -125,9 +125,9 @@ Partial Public Class TA01
         If SplitContainer1.SplitterDistance <> 0 Then
             SplitContainer1.SplitterDistance = 0
         Else
-            ' -999999 is the grid's invalid row handle. The panel opens only when a row is
-            ' focused.
-            If AdvBandedGridView1.FocusedRowHandle <> -999999 Then
+            ' Group rows and the invalid row handle (-999999) are negative. The panel opens only
+            ' when a data row is focused.
+            If AdvBandedGridView1.FocusedRowHandle >= 0 Then
                 SplitContainer1.SplitterDistance = 85
 
                 Dim crow As DataRow
@@ -253,6 +253,8 @@ Partial Public Class TA01
             GTbxSCAN_IO5.Text = ""
             GTbxSCAN_TIME6.Text = ""
             GTbxSCAN_IO6.Text = ""
+            GTbxSCAN_TIME7.Text = ""
+            GTbxSCAN_IO7.Text = ""
             Tbxcount1.Text = ""
             Tbxcount2.Text = ""
             Tbxcount3.Text = ""

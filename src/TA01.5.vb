@@ -19,9 +19,9 @@ Partial Public Class TA01
         End If
 
         Dim drv As Object
-        ' The grid row is only copied back when the view reports a focused handle other than
-        ' -999999. The database update below runs either way.
-        If AdvBandedGridView1.FocusedRowHandle <> -999999 Then
+        ' The grid row is only copied back when a data row is focused (group rows and the invalid
+        ' handle -999999 are negative). The database update below runs either way.
+        If AdvBandedGridView1.FocusedRowHandle >= 0 Then
 
             ' The row handle is a view position. GetDataSourceRowIndex maps it to the DataTable
             ' row, which can differ once the grid is sorted or filtered.

@@ -39,12 +39,13 @@ Public Class DatabaseTests
             {"T01", "101", "ทดสอบ หนึ่ง", "ผลิต", "07/12/2569", "07:55:00", "07:57:00", "12:00:00", "13:00:00", "18:10:00"},
             {"T02", "102", "ทดสอบ สอง", "ผลิต", "07/12/2569 00:00:00", "20:30:00"},
             {"T02", "102", "ทดสอบ สอง", "ผลิต", "08/12/2569", "05:40:00"},
-            {"T03", "103", "ทดสอบ สาม", "ผลิต", "09/12/2569", "08:00:00"}))
+            {"T03", "103", "ทดสอบ สาม", "ผลิต", "09/12/2569"}.Concat(Enumerable.Range(1, 20).Select(Function(n) "08:" & n.ToString("00") & ":00")).ToArray))
         Assert.Equal(form.OpenFileDialog1.FileName, form.BTbxExcelFile.Text)
         Assert.Equal(DataRowState.Deleted, form.DataTable1.Rows(0).RowState)
         Assert.Equal({"T01", "101", "07:55:00", "18:10:00"}, {form.GridControl1.Rows(0).Cells("PCODE").Value, form.GridControl1.Rows(0).Cells("USER_ID").Value,
             form.GridControl1.Rows(0).Cells("SCAN_TIME1").Value, form.GridControl1.Rows(0).Cells("SCAN_TIME5").Value})
         Assert.Equal(DBNull.Value, form.DataTable1.Rows(1)("SCAN_TIME6"))
+        Assert.Equal({"08:19:00", "08:20:00"}, {form.DataTable1.Rows(4)("SCAN_TIME19"), form.DataTable1.Rows(4)("SCAN_TIME20")})
         Assert.Equal(4, form.GridControl1.Rows.Count)
         Assert.Equal({"Import Completed. (Total 3 rows)"}, Answer(AddressOf form.BtnImport.PerformClick))
         Assert.Same(form.XtraTabPage2, form.XtraTabControl1.SelectedTabPage)
@@ -70,14 +71,12 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
-    Public Sub BrowseOfAFileThatIsNotAWorkbookShowsAMessageAndKeepsTheTable()
+    Public Sub BrowseOfAFileThatIsNotAWorkbookShowsAMessageAndAnEmptyTable()
         Dim form As TA01 = OpenTA01()
-        Dim table As DataTable = form.DataTable1
         form.OpenFileDialog1.FileName = Path.GetTempFileName
         File.WriteAllText(form.OpenFileDialog1.FileName, "PCODE,EVENT_TIME")
         Assert.Single(Answer(AddressOf form.BTbxExcelFile.Controls.OfType(Of Button).Single.PerformClick))
-        Assert.Same(table, form.DataTable1)
-        Assert.Equal(0, table.Rows.Count)
+        Assert.Equal(0, form.DataTable1.Rows.Count)
         form.Close()
     End Sub
 
