@@ -1,5 +1,7 @@
 ' Stand-in for the EnterpriseDT FTP component (a replacement, not the real product): the members
-' that TA01 sets and calls, handing the FTP work on to FluentFTP.
+' that TA01 sets and calls, handing the FTP work on to FluentFTP. Each call goes through FluentFTP's
+' asynchronous methods: its synchronous reads close the wait handle of a socket read that Mono may
+' still be completing, which ends the process.
 Imports FluentFTP
 
 Namespace EnterpriseDT.Net.Ftp
@@ -19,7 +21,7 @@ Namespace EnterpriseDT.Net.Ftp
 
         Public Sub Connect()
             _client = New FtpClient(ServerAddress, UserName, Password)
-            _client.Connect()
+            Run(Function() _client.ConnectAsync())
         End Sub
 
         Public ReadOnly Property IsConnected As Boolean
@@ -30,22 +32,31 @@ Namespace EnterpriseDT.Net.Ftp
 
         Public Property ServerDirectory As String
             Get
-                Return _client.GetWorkingDirectory()
+                Return Run(Function() _client.GetWorkingDirectoryAsync())
             End Get
             Set(ByVal value As String)
-                _client.SetWorkingDirectory(value)
+                Run(Function() _client.SetWorkingDirectoryAsync(value))
             End Set
         End Property
 
         Public Sub UploadFile(ByVal localPath As String, ByVal remoteFile As String)
-            If _client.UploadFile(localPath, remoteFile) <> FtpStatus.Success Then
+            If Run(Function() _client.UploadFileAsync(localPath, remoteFile)) <> FtpStatus.Success Then
                 Throw New FtpException("Upload failed: " & remoteFile)
             End If
         End Sub
 
         Public Sub Close()
-            _client.Disconnect()
+            Run(Function() _client.DisconnectAsync())
         End Sub
+
+        ''' <summary>Runs the work on the thread pool, away from the form's thread, and waits for it.</summary>
+        Private Shared Sub Run(ByVal work As Func(Of Task))
+            Task.Run(work).GetAwaiter().GetResult()
+        End Sub
+
+        Private Shared Function Run(Of T)(ByVal work As Func(Of Task(Of T))) As T
+            Return Task.Run(work).GetAwaiter().GetResult()
+        End Function
     End Class
 
 End Namespace
