@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Public Module DateFunction
 
     ''' <summary>Today as Buddhist-era dd/MM/yyyy.</summary>

@@ -1,6 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Windows.Forms
-
 ''' <summary>A report viewer that sets the collected parameter values on its report before it shows it.</summary>
 Public Class ReportViewerMini
     Inherits System.Windows.Forms.UserControl

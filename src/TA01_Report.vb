@@ -1,5 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-
 ''' <summary>Typed wrapper around the embedded TA01 layout, the report of TA01's third tab.</summary>
 Public Class TA01_Report
     Inherits ReportClass

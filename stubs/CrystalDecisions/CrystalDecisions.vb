@@ -2,9 +2,6 @@
 ' renders nothing). A report's layout is a text resource that lists its sections and parameters,
 ' one "section NAME" or "parameter NAME" a line; the viewer shows a report's resource name and
 ' parameter values as plain text.
-Imports System.IO
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Shared
 
 Namespace CrystalDecisions.Shared
 

@@ -1,9 +1,5 @@
 ' Stand-in for DevExpress XtraEditors (a replacement, not the real product): editors built on the
 ' WinForms TextBox, CheckBox, Label, Button and Panel.
-Imports DevExpress.Utils
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.Mask
-Imports DevExpress.XtraEditors.Repository
 
 Namespace DevExpress.XtraEditors.Controls
 

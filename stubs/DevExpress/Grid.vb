@@ -1,13 +1,6 @@
 ' Stand-in for DevExpress XtraGrid (a replacement, not the real product): GridControl is a
 ' DataGridView; its views lay out the bound columns, show cells through each column's editor and
 ' report the focused row.
-Imports System.IO
-Imports DevExpress.Utils
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Views.Base
-Imports NPOI.HSSF.UserModel
-Imports NPOI.SS.UserModel
 
 Namespace DevExpress.XtraGrid
 

@@ -2,7 +2,6 @@
 ' that TA01 sets and calls, handing the FTP work on to FluentFTP. Each call goes through FluentFTP's
 ' asynchronous methods: its synchronous reads close the wait handle of a socket read that Mono may
 ' still be completing, which ends the process.
-Imports FluentFTP
 
 Namespace EnterpriseDT.Net.Ftp
 

@@ -6,11 +6,6 @@
 ' value is the cell's text as the sheet shows it (IMEX=1); an empty cell is DBNull.
 ' It is declared at the global level, so that OleDb.OleDbConnection inside namespace MelnoFen binds
 ' to it before the project-level Import of System.Data.
-Imports System.Data.Common
-Imports System.IO
-Imports System.Text.RegularExpressions
-Imports NPOI.HSSF.UserModel
-Imports NPOI.SS.UserModel
 
 Namespace OleDb
 

@@ -1,9 +1,6 @@
 ' Stand-in for SQL Server (a replacement, not the real product): a small TDS 7.4 server for the
 ' SqlClient of Mono, handing the SQL on to MariaDB through MySqlConnector.
 ' Usage: SqlServer.exe [port] [MariaDB connection string without user, password and database]
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Threading
 
 Module Program
 

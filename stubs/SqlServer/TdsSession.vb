@@ -3,9 +3,6 @@
 ' user, password and database, runs SQL batches, RPC calls (sp_executesql and stored procedures)
 ' and transaction requests on it, and sends the results, row counts and errors back as TDS tokens.
 ' Only the T-SQL forms that MelnoFen sends are translated.
-Imports System.Net.Sockets
-Imports System.Text.RegularExpressions
-Imports MySqlConnector
 
 Public Class TdsSession
 

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports NPOI.HSSF.UserModel
-
 Public Class DatabaseTests
 
     ''' <summary>

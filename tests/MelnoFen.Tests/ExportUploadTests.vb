@@ -1,6 +1,3 @@
-Imports System.IO
-Imports NPOI.HSSF.UserModel
-
 Public Class ExportUploadTests
 
     ''' <summary>TA01 with the listed row of one person on a day (yyyy-MM-dd, shown as dd/MM/yyyy of the Thai year).</summary>

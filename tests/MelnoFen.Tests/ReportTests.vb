@@ -1,8 +1,3 @@
-Imports System.Reflection
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.ReportSource
-Imports CrystalDecisions.Shared
-
 Public Class ReportTests
 
     <Fact>
