@@ -1,603 +1,326 @@
-Imports Microsoft.Win32
-Imports System
-Imports System.IO.Path
-Imports System.Windows.Forms
+Imports System.Globalization
 Imports System.Data.SqlClient
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.Utils
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.Mask
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.BandedGrid
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraGrid.Columns
-Imports CrystalDecisions.Shared
-Imports CrystalDecisions.CrystalReports.Engine
-Imports FileHelpers
+
 Partial Public Class TA01
     Inherits System.Windows.Forms.Form
 
+    Private Sub ReadExcelFile(ByVal StrFilePath As String, ByRef objdt As DataTable)
+        Dim objExcelConnection As New OleDb.OleDbConnection
+        Dim objExcelDataAdapter As OleDb.OleDbDataAdapter
+        Dim objCommand As OleDb.OleDbCommand
+        Dim StrQuery As String = ""
 
-    'NOTE: The following procedure is required by the Windows Form Designer
-    'It can be modified using the Windows Form Designer.  
-    'Do not modify it using the code editor.
-    <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
-        Dim StyleFormatCondition1 As DevExpress.XtraGrid.StyleFormatCondition = New DevExpress.XtraGrid.StyleFormatCondition
-        Dim StyleFormatCondition2 As DevExpress.XtraGrid.StyleFormatCondition = New DevExpress.XtraGrid.StyleFormatCondition
-        Dim StyleFormatCondition3 As DevExpress.XtraGrid.StyleFormatCondition = New DevExpress.XtraGrid.StyleFormatCondition
-        Dim StyleFormatCondition4 As DevExpress.XtraGrid.StyleFormatCondition = New DevExpress.XtraGrid.StyleFormatCondition
-        Dim StyleFormatCondition5 As DevExpress.XtraGrid.StyleFormatCondition = New DevExpress.XtraGrid.StyleFormatCondition
-        Dim StyleFormatCondition6 As DevExpress.XtraGrid.StyleFormatCondition = New DevExpress.XtraGrid.StyleFormatCondition
-        Dim StyleFormatCondition7 As DevExpress.XtraGrid.StyleFormatCondition = New DevExpress.XtraGrid.StyleFormatCondition
-        Me.LabelControl7.Appearance.Options.UseTextOptions = True
-        Me.LabelControl7.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl7.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl7.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl7.Location = New System.Drawing.Point(365, 3)
-        Me.LabelControl7.Name = "LabelControl7"
-        Me.LabelControl7.Size = New System.Drawing.Size(49, 20)
-        Me.LabelControl7.TabIndex = 32
-        Me.LabelControl7.Text = "OT3"
-        '
-        'GTbxSCAN_TIME6
-        '
-        Me.GTbxSCAN_TIME6.EnterMoveNextControl = True
-        Me.GTbxSCAN_TIME6.Location = New System.Drawing.Point(683, 63)
-        Me.GTbxSCAN_TIME6.Name = "GTbxSCAN_TIME6"
-        Me.GTbxSCAN_TIME6.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxSCAN_TIME6.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxSCAN_TIME6.Properties.Mask.BeepOnError = True
-        Me.GTbxSCAN_TIME6.Properties.Mask.EditMask = "(0?\d|1\d|2[0-3]):[0-5]\d:[0-5]\d"
-        Me.GTbxSCAN_TIME6.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-        Me.GTbxSCAN_TIME6.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxSCAN_TIME6.Size = New System.Drawing.Size(67, 20)
-        Me.GTbxSCAN_TIME6.TabIndex = 21
-        '
-        'GTbxSCAN_TIME5
-        '
-        Me.GTbxSCAN_TIME5.EnterMoveNextControl = True
-        Me.GTbxSCAN_TIME5.Location = New System.Drawing.Point(547, 63)
-        Me.GTbxSCAN_TIME5.Name = "GTbxSCAN_TIME5"
-        Me.GTbxSCAN_TIME5.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxSCAN_TIME5.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxSCAN_TIME5.Properties.Mask.BeepOnError = True
-        Me.GTbxSCAN_TIME5.Properties.Mask.EditMask = "(0?\d|1\d|2[0-3]):[0-5]\d:[0-5]\d"
-        Me.GTbxSCAN_TIME5.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-        Me.GTbxSCAN_TIME5.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxSCAN_TIME5.Size = New System.Drawing.Size(67, 20)
-        Me.GTbxSCAN_TIME5.TabIndex = 19
-        '
-        'GTbxSCAN_TIME4
-        '
-        Me.GTbxSCAN_TIME4.EnterMoveNextControl = True
-        Me.GTbxSCAN_TIME4.Location = New System.Drawing.Point(411, 63)
-        Me.GTbxSCAN_TIME4.Name = "GTbxSCAN_TIME4"
-        Me.GTbxSCAN_TIME4.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxSCAN_TIME4.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxSCAN_TIME4.Properties.Mask.BeepOnError = True
-        Me.GTbxSCAN_TIME4.Properties.Mask.EditMask = "(0?\d|1\d|2[0-3]):[0-5]\d:[0-5]\d"
-        Me.GTbxSCAN_TIME4.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-        Me.GTbxSCAN_TIME4.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxSCAN_TIME4.Size = New System.Drawing.Size(67, 20)
-        Me.GTbxSCAN_TIME4.TabIndex = 17
-        '
-        'GTbxSCAN_TIME3
-        '
-        Me.GTbxSCAN_TIME3.EnterMoveNextControl = True
-        Me.GTbxSCAN_TIME3.Location = New System.Drawing.Point(275, 63)
-        Me.GTbxSCAN_TIME3.Name = "GTbxSCAN_TIME3"
-        Me.GTbxSCAN_TIME3.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxSCAN_TIME3.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxSCAN_TIME3.Properties.Mask.BeepOnError = True
-        Me.GTbxSCAN_TIME3.Properties.Mask.EditMask = "(0?\d|1\d|2[0-3]):[0-5]\d:[0-5]\d"
-        Me.GTbxSCAN_TIME3.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-        Me.GTbxSCAN_TIME3.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxSCAN_TIME3.Size = New System.Drawing.Size(67, 20)
-        Me.GTbxSCAN_TIME3.TabIndex = 15
-        '
-        'GTbxSCAN_TIME2
-        '
-        Me.GTbxSCAN_TIME2.EnterMoveNextControl = True
-        Me.GTbxSCAN_TIME2.Location = New System.Drawing.Point(139, 63)
-        Me.GTbxSCAN_TIME2.Name = "GTbxSCAN_TIME2"
-        Me.GTbxSCAN_TIME2.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxSCAN_TIME2.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxSCAN_TIME2.Properties.Mask.BeepOnError = True
-        Me.GTbxSCAN_TIME2.Properties.Mask.EditMask = "(0?\d|1\d|2[0-3]):[0-5]\d:[0-5]\d"
-        Me.GTbxSCAN_TIME2.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-        Me.GTbxSCAN_TIME2.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxSCAN_TIME2.Size = New System.Drawing.Size(67, 20)
-        Me.GTbxSCAN_TIME2.TabIndex = 13
-        '
-        'GTbxSCAN_TIME1
-        '
-        Me.GTbxSCAN_TIME1.EnterMoveNextControl = True
-        Me.GTbxSCAN_TIME1.Location = New System.Drawing.Point(3, 63)
-        Me.GTbxSCAN_TIME1.Name = "GTbxSCAN_TIME1"
-        Me.GTbxSCAN_TIME1.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxSCAN_TIME1.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxSCAN_TIME1.Properties.Mask.BeepOnError = True
-        Me.GTbxSCAN_TIME1.Properties.Mask.EditMask = "(0?\d|1\d|2[0-3]):[0-5]\d:[0-5]\d"
-        Me.GTbxSCAN_TIME1.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-        Me.GTbxSCAN_TIME1.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxSCAN_TIME1.Size = New System.Drawing.Size(67, 20)
-        Me.GTbxSCAN_TIME1.TabIndex = 11
-        '
-        'GTbxOT_TOTAL
-        '
-        Me.GTbxOT_TOTAL.EnterMoveNextControl = True
-        Me.GTbxOT_TOTAL.Location = New System.Drawing.Point(413, 22)
-        Me.GTbxOT_TOTAL.Name = "GTbxOT_TOTAL"
-        Me.GTbxOT_TOTAL.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxOT_TOTAL.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxOT_TOTAL.Properties.Mask.BeepOnError = True
-        Me.GTbxOT_TOTAL.Properties.Mask.EditMask = "n"
-        Me.GTbxOT_TOTAL.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.GTbxOT_TOTAL.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxOT_TOTAL.Properties.ReadOnly = True
-        Me.GTbxOT_TOTAL.Size = New System.Drawing.Size(77, 20)
-        Me.GTbxOT_TOTAL.TabIndex = 6
-        Me.GTbxOT_TOTAL.TabStop = False
-        '
-        'LabelControl27
-        '
-        Me.LabelControl27.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl27.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl27.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl27.Appearance.Options.UseBackColor = True
-        Me.LabelControl27.Appearance.Options.UseFont = True
-        Me.LabelControl27.Appearance.Options.UseTextOptions = True
-        Me.LabelControl27.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl27.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl27.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl27.Location = New System.Drawing.Point(749, 44)
-        Me.LabelControl27.Name = "LabelControl27"
-        Me.LabelControl27.Size = New System.Drawing.Size(69, 20)
-        Me.LabelControl27.TabIndex = 32
-        Me.LabelControl27.Text = "เข้า/ออก 6"
-        '
-        'LabelControl25
-        '
-        Me.LabelControl25.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl25.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl25.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl25.Appearance.Options.UseBackColor = True
-        Me.LabelControl25.Appearance.Options.UseFont = True
-        Me.LabelControl25.Appearance.Options.UseTextOptions = True
-        Me.LabelControl25.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl25.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl25.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl25.Location = New System.Drawing.Point(613, 44)
-        Me.LabelControl25.Name = "LabelControl25"
-        Me.LabelControl25.Size = New System.Drawing.Size(69, 20)
-        Me.LabelControl25.TabIndex = 32
-        Me.LabelControl25.Text = "เข้า/ออก 5"
-        '
-        'LabelControl23
-        '
-        Me.LabelControl23.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl23.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl23.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl23.Appearance.Options.UseBackColor = True
-        Me.LabelControl23.Appearance.Options.UseFont = True
-        Me.LabelControl23.Appearance.Options.UseTextOptions = True
-        Me.LabelControl23.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl23.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl23.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl23.Location = New System.Drawing.Point(477, 44)
-        Me.LabelControl23.Name = "LabelControl23"
-        Me.LabelControl23.Size = New System.Drawing.Size(69, 20)
-        Me.LabelControl23.TabIndex = 32
-        Me.LabelControl23.Text = "เข้า/ออก 4"
-        '
-        'LabelControl20
-        '
-        Me.LabelControl20.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl20.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl20.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl20.Appearance.Options.UseBackColor = True
-        Me.LabelControl20.Appearance.Options.UseFont = True
-        Me.LabelControl20.Appearance.Options.UseTextOptions = True
-        Me.LabelControl20.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl20.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl20.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl20.Location = New System.Drawing.Point(341, 44)
-        Me.LabelControl20.Name = "LabelControl20"
-        Me.LabelControl20.Size = New System.Drawing.Size(69, 20)
-        Me.LabelControl20.TabIndex = 32
-        Me.LabelControl20.Text = "เข้า/ออก 3"
-        '
-        'LabelControl18
-        '
-        Me.LabelControl18.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl18.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl18.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl18.Appearance.Options.UseBackColor = True
-        Me.LabelControl18.Appearance.Options.UseFont = True
-        Me.LabelControl18.Appearance.Options.UseTextOptions = True
-        Me.LabelControl18.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl18.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl18.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl18.Location = New System.Drawing.Point(205, 44)
-        Me.LabelControl18.Name = "LabelControl18"
-        Me.LabelControl18.Size = New System.Drawing.Size(69, 20)
-        Me.LabelControl18.TabIndex = 32
-        Me.LabelControl18.Text = "เข้า/ออก 2"
-        '
-        'LabelControl16
-        '
-        Me.LabelControl16.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl16.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl16.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl16.Appearance.Options.UseBackColor = True
-        Me.LabelControl16.Appearance.Options.UseFont = True
-        Me.LabelControl16.Appearance.Options.UseTextOptions = True
-        Me.LabelControl16.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl16.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl16.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl16.Location = New System.Drawing.Point(69, 44)
-        Me.LabelControl16.Name = "LabelControl16"
-        Me.LabelControl16.Size = New System.Drawing.Size(69, 20)
-        Me.LabelControl16.TabIndex = 32
-        Me.LabelControl16.Text = "เข้า/ออก 1"
-        '
-        'LabelControl26
-        '
-        Me.LabelControl26.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl26.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl26.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl26.Appearance.Options.UseBackColor = True
-        Me.LabelControl26.Appearance.Options.UseFont = True
-        Me.LabelControl26.Appearance.Options.UseTextOptions = True
-        Me.LabelControl26.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl26.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl26.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl26.Location = New System.Drawing.Point(683, 44)
-        Me.LabelControl26.Name = "LabelControl26"
-        Me.LabelControl26.Size = New System.Drawing.Size(67, 20)
-        Me.LabelControl26.TabIndex = 32
-        Me.LabelControl26.Text = "ลงเวลา 6"
-        '
-        'LabelControl24
-        '
-        Me.LabelControl24.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl24.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl24.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl24.Appearance.Options.UseBackColor = True
-        Me.LabelControl24.Appearance.Options.UseFont = True
-        Me.LabelControl24.Appearance.Options.UseTextOptions = True
-        Me.LabelControl24.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl24.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl24.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl24.Location = New System.Drawing.Point(547, 44)
-        Me.LabelControl24.Name = "LabelControl24"
-        Me.LabelControl24.Size = New System.Drawing.Size(67, 20)
-        Me.LabelControl24.TabIndex = 32
-        Me.LabelControl24.Text = "ลงเวลา 5"
-        '
-        'LabelControl21
-        '
-        Me.LabelControl21.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl21.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl21.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl21.Appearance.Options.UseBackColor = True
-        Me.LabelControl21.Appearance.Options.UseFont = True
-        Me.LabelControl21.Appearance.Options.UseTextOptions = True
-        Me.LabelControl21.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl21.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl21.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl21.Location = New System.Drawing.Point(411, 44)
-        Me.LabelControl21.Name = "LabelControl21"
-        Me.LabelControl21.Size = New System.Drawing.Size(67, 20)
-        Me.LabelControl21.TabIndex = 32
-        Me.LabelControl21.Text = "ลงเวลา 4"
-        '
-        'LabelControl19
-        '
-        Me.LabelControl19.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl19.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl19.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl19.Appearance.Options.UseBackColor = True
-        Me.LabelControl19.Appearance.Options.UseFont = True
-        Me.LabelControl19.Appearance.Options.UseTextOptions = True
-        Me.LabelControl19.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl19.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl19.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl19.Location = New System.Drawing.Point(275, 44)
-        Me.LabelControl19.Name = "LabelControl19"
-        Me.LabelControl19.Size = New System.Drawing.Size(67, 20)
-        Me.LabelControl19.TabIndex = 32
-        Me.LabelControl19.Text = "ลงเวลา 3"
-        '
-        'LabelControl17
-        '
-        Me.LabelControl17.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl17.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl17.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl17.Appearance.Options.UseBackColor = True
-        Me.LabelControl17.Appearance.Options.UseFont = True
-        Me.LabelControl17.Appearance.Options.UseTextOptions = True
-        Me.LabelControl17.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl17.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl17.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl17.Location = New System.Drawing.Point(139, 44)
-        Me.LabelControl17.Name = "LabelControl17"
-        Me.LabelControl17.Size = New System.Drawing.Size(67, 20)
-        Me.LabelControl17.TabIndex = 32
-        Me.LabelControl17.Text = "ลงเวลา 2"
-        '
-        'LabelControl15
-        '
-        Me.LabelControl15.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl15.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl15.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl15.Appearance.Options.UseBackColor = True
-        Me.LabelControl15.Appearance.Options.UseFont = True
-        Me.LabelControl15.Appearance.Options.UseTextOptions = True
-        Me.LabelControl15.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl15.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl15.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl15.Location = New System.Drawing.Point(3, 44)
-        Me.LabelControl15.Name = "LabelControl15"
-        Me.LabelControl15.Size = New System.Drawing.Size(67, 20)
-        Me.LabelControl15.TabIndex = 32
-        Me.LabelControl15.Text = "ลงเวลา 1"
-        '
-        'LabelControl8
-        '
-        Me.LabelControl8.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl8.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl8.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl8.Appearance.Options.UseBackColor = True
-        Me.LabelControl8.Appearance.Options.UseFont = True
-        Me.LabelControl8.Appearance.Options.UseTextOptions = True
-        Me.LabelControl8.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl8.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl8.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl8.Location = New System.Drawing.Point(413, 3)
-        Me.LabelControl8.Name = "LabelControl8"
-        Me.LabelControl8.Size = New System.Drawing.Size(77, 20)
-        Me.LabelControl8.TabIndex = 32
-        Me.LabelControl8.Text = "OT TOTAL"
-        '
-        'GTbxOT3
-        '
-        Me.GTbxOT3.EnterMoveNextControl = True
-        Me.GTbxOT3.Location = New System.Drawing.Point(365, 22)
-        Me.GTbxOT3.Name = "GTbxOT3"
-        Me.GTbxOT3.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxOT3.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxOT3.Properties.Mask.BeepOnError = True
-        Me.GTbxOT3.Properties.Mask.EditMask = "n"
-        Me.GTbxOT3.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.GTbxOT3.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxOT3.Size = New System.Drawing.Size(49, 20)
-        Me.GTbxOT3.TabIndex = 5
-        '
-        'GTbxPCODE
-        '
-        Me.GTbxPCODE.Enabled = False
-        Me.GTbxPCODE.EnterMoveNextControl = True
-        Me.GTbxPCODE.Location = New System.Drawing.Point(3, 22)
-        Me.GTbxPCODE.Name = "GTbxPCODE"
-        Me.GTbxPCODE.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxPCODE.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxPCODE.Properties.Mask.BeepOnError = True
-        Me.GTbxPCODE.Size = New System.Drawing.Size(69, 20)
-        Me.GTbxPCODE.TabIndex = 0
-        '
-        'LabelControl13
-        '
-        Me.LabelControl13.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl13.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl13.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl13.Appearance.Options.UseBackColor = True
-        Me.LabelControl13.Appearance.Options.UseFont = True
-        Me.LabelControl13.Appearance.Options.UseTextOptions = True
-        Me.LabelControl13.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl13.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl13.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl13.Location = New System.Drawing.Point(717, 3)
-        Me.LabelControl13.Name = "LabelControl13"
-        Me.LabelControl13.Size = New System.Drawing.Size(101, 20)
-        Me.LabelControl13.TabIndex = 32
-        Me.LabelControl13.Text = "Remark"
-        '
-        'GTbxPNAME
-        '
-        Me.GTbxPNAME.Enabled = False
-        Me.GTbxPNAME.EnterMoveNextControl = True
-        Me.GTbxPNAME.Location = New System.Drawing.Point(71, 22)
-        Me.GTbxPNAME.Name = "GTbxPNAME"
-        Me.GTbxPNAME.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxPNAME.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxPNAME.Properties.Mask.BeepOnError = True
-        Me.GTbxPNAME.Size = New System.Drawing.Size(141, 20)
-        Me.GTbxPNAME.TabIndex = 1
-        '
-        'GTbxOT2
-        '
-        Me.GTbxOT2.EnterMoveNextControl = True
-        Me.GTbxOT2.Location = New System.Drawing.Point(317, 22)
-        Me.GTbxOT2.Name = "GTbxOT2"
-        Me.GTbxOT2.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxOT2.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxOT2.Properties.Mask.BeepOnError = True
-        Me.GTbxOT2.Properties.Mask.EditMask = "n"
-        Me.GTbxOT2.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.GTbxOT2.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxOT2.Size = New System.Drawing.Size(49, 20)
-        Me.GTbxOT2.TabIndex = 4
-        '
-        'LabelControl9
-        '
-        Me.LabelControl9.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl9.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl9.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl9.Appearance.Options.UseBackColor = True
-        Me.LabelControl9.Appearance.Options.UseFont = True
-        Me.LabelControl9.Appearance.Options.UseTextOptions = True
-        Me.LabelControl9.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl9.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl9.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl9.Location = New System.Drawing.Point(489, 3)
-        Me.LabelControl9.Name = "LabelControl9"
-        Me.LabelControl9.Size = New System.Drawing.Size(77, 20)
-        Me.LabelControl9.TabIndex = 32
-        Me.LabelControl9.Text = "เงินล่วงเวลา"
-        '
-        'LabelControl12
-        '
-        Me.LabelControl12.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl12.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl12.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl12.Appearance.Options.UseBackColor = True
-        Me.LabelControl12.Appearance.Options.UseFont = True
-        Me.LabelControl12.Appearance.Options.UseTextOptions = True
-        Me.LabelControl12.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl12.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl12.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl12.Location = New System.Drawing.Point(622, 3)
-        Me.LabelControl12.Name = "LabelControl12"
-        Me.LabelControl12.Size = New System.Drawing.Size(96, 20)
-        Me.LabelControl12.TabIndex = 32
-        Me.LabelControl12.Text = "สถานะ"
-        '
-        'LabelControl10
-        '
-        Me.LabelControl10.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabelControl10.Appearance.BackColor2 = System.Drawing.Color.Silver
-        Me.LabelControl10.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LabelControl10.Appearance.Options.UseBackColor = True
-        Me.LabelControl10.Appearance.Options.UseFont = True
-        Me.LabelControl10.Appearance.Options.UseTextOptions = True
-        Me.LabelControl10.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.LabelControl10.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.LabelControl10.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.LabelControl10.Location = New System.Drawing.Point(565, 3)
-        Me.LabelControl10.Name = "LabelControl10"
-        Me.LabelControl10.Size = New System.Drawing.Size(58, 20)
-        Me.LabelControl10.TabIndex = 32
-        Me.LabelControl10.Text = "หยุด"
-        '
-        'GTbxOT1
-        '
-        Me.GTbxOT1.EnterMoveNextControl = True
-        Me.GTbxOT1.Location = New System.Drawing.Point(269, 22)
-        Me.GTbxOT1.Name = "GTbxOT1"
-        Me.GTbxOT1.Properties.Appearance.Options.UseTextOptions = True
-        Me.GTbxOT1.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.GTbxOT1.Properties.Mask.BeepOnError = True
-        Me.GTbxOT1.Properties.Mask.EditMask = "n"
-        Me.GTbxOT1.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
-        Me.GTbxOT1.Properties.Mask.ShowPlaceHolders = False
-        Me.GTbxOT1.Size = New System.Drawing.Size(49, 20)
-        Me.GTbxOT1.TabIndex = 3
-        '
-        'GridControl2
-        '
-        Me.GridControl2.DataMember = "Table2"
-        Me.GridControl2.DataSource = Me.DataSet1
-        Me.GridControl2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.GridControl2.EmbeddedNavigator.Buttons.Append.Visible = False
-        Me.GridControl2.EmbeddedNavigator.Buttons.Remove.Visible = False
-        Me.GridControl2.EmbeddedNavigator.Name = ""
-        Me.GridControl2.Location = New System.Drawing.Point(0, 0)
-        Me.GridControl2.MainView = Me.AdvBandedGridView1
-        Me.GridControl2.Name = "GridControl2"
-        Me.GridControl2.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.ResTime, Me.ResChk, Me.ResCboDayNight, Me.ResLueStatus, Me.RepINT})
-        Me.GridControl2.Size = New System.Drawing.Size(963, 325)
-        Me.GridControl2.TabIndex = 1
-        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.AdvBandedGridView1})
-        '
-        'AdvBandedGridView1
-        '
-        Me.AdvBandedGridView1.Appearance.HeaderPanel.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
-        Me.AdvBandedGridView1.Appearance.HeaderPanel.Options.UseFont = True
-        Me.AdvBandedGridView1.Appearance.HeaderPanel.Options.UseTextOptions = True
-        Me.AdvBandedGridView1.Appearance.HeaderPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.AdvBandedGridView1.Bands.AddRange(New DevExpress.XtraGrid.Views.BandedGrid.GridBand() {Me.GridBand1, Me.GridBand2})
-        Me.AdvBandedGridView1.Columns.AddRange(New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn() {Me.colPCODE, Me.colPNAME, Me.colSCAN_TIME1, Me.colSCAN_IO1, Me.colSCAN_COUNT1, Me.colSCAN_TIME2, Me.colSCAN_IO2, Me.colSCAN_COUNT2, Me.colSCAN_TIME3, Me.colSCAN_IO3, Me.colSCAN_COUNT3, Me.colSCAN_TIME4, Me.colSCAN_IO4, Me.colSCAN_COUNT4, Me.colSCAN_TIME5, Me.colSCAN_IO5, Me.colSCAN_COUNT5, Me.colSCAN_TIME6, Me.colSCAN_IO6, Me.colSCAN_COUNT6, Me.colSCAN_TIME71, Me.colSCAN_IO7, Me.colSCAN_COUNT7, Me.colNEXT_DAY_TIME, Me.colSCANS, Me.colSHIFT, Me.colOT1_HOUR, Me.colOT2_HOUR, Me.colOT3_HOUR, Me.colOT_HOUR, Me.colOT_PLUS, Me.colOFF_HOUR, Me.colSTATUS_CODE, Me.colHOLIDAY_FLAG, Me.colREMARK, Me.colUSER_ID1, Me.colUPDATE_TIME, Me.colBRANCH})
-        StyleFormatCondition1.Appearance.BackColor = System.Drawing.Color.White
-        StyleFormatCondition1.Appearance.BackColor2 = System.Drawing.Color.White
-        StyleFormatCondition1.Appearance.ForeColor = System.Drawing.Color.White
-        StyleFormatCondition1.Appearance.Options.UseBackColor = True
-        StyleFormatCondition1.Appearance.Options.UseFont = True
-        StyleFormatCondition1.Appearance.Options.UseForeColor = True
-        StyleFormatCondition1.Column = Me.colSCAN_COUNT1
-        StyleFormatCondition1.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
-        StyleFormatCondition1.Value1 = 0
-        StyleFormatCondition2.Appearance.BackColor = System.Drawing.Color.White
-        StyleFormatCondition2.Appearance.BackColor2 = System.Drawing.Color.White
-        StyleFormatCondition2.Appearance.ForeColor = System.Drawing.Color.White
-        StyleFormatCondition2.Appearance.Options.UseBackColor = True
-        StyleFormatCondition2.Appearance.Options.UseFont = True
-        StyleFormatCondition2.Appearance.Options.UseForeColor = True
-        StyleFormatCondition2.Column = Me.colSCAN_COUNT2
-        StyleFormatCondition2.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
-        StyleFormatCondition2.Value1 = 0
-        StyleFormatCondition3.Appearance.BackColor = System.Drawing.Color.White
-        StyleFormatCondition3.Appearance.BackColor2 = System.Drawing.Color.White
-        StyleFormatCondition3.Appearance.ForeColor = System.Drawing.Color.White
-        StyleFormatCondition3.Appearance.Options.UseBackColor = True
-        StyleFormatCondition3.Appearance.Options.UseFont = True
-        StyleFormatCondition3.Appearance.Options.UseForeColor = True
-        StyleFormatCondition3.Column = Me.colSCAN_COUNT3
-        StyleFormatCondition3.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
-        StyleFormatCondition3.Value1 = 0
-        StyleFormatCondition4.Appearance.BackColor = System.Drawing.Color.White
-        StyleFormatCondition4.Appearance.BackColor2 = System.Drawing.Color.White
-        StyleFormatCondition4.Appearance.ForeColor = System.Drawing.Color.White
-        StyleFormatCondition4.Appearance.Options.UseBackColor = True
-        StyleFormatCondition4.Appearance.Options.UseForeColor = True
-        StyleFormatCondition4.Column = Me.colSCAN_COUNT4
-        StyleFormatCondition4.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
-        StyleFormatCondition4.Value1 = 0
-        StyleFormatCondition5.Appearance.BackColor = System.Drawing.Color.White
-        StyleFormatCondition5.Appearance.BackColor2 = System.Drawing.Color.White
-        StyleFormatCondition5.Appearance.ForeColor = System.Drawing.Color.White
-        StyleFormatCondition5.Appearance.Options.UseBackColor = True
-        StyleFormatCondition5.Appearance.Options.UseFont = True
-        StyleFormatCondition5.Appearance.Options.UseForeColor = True
-        StyleFormatCondition5.Column = Me.colSCAN_COUNT5
-        StyleFormatCondition5.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
-        StyleFormatCondition5.Value1 = 0
-        StyleFormatCondition6.Appearance.BackColor = System.Drawing.Color.White
-        StyleFormatCondition6.Appearance.BackColor2 = System.Drawing.Color.White
-        StyleFormatCondition6.Appearance.ForeColor = System.Drawing.Color.White
-        StyleFormatCondition6.Appearance.Options.UseBackColor = True
-        StyleFormatCondition6.Appearance.Options.UseFont = True
-        StyleFormatCondition6.Appearance.Options.UseForeColor = True
-        StyleFormatCondition6.Column = Me.colSCAN_COUNT6
-        StyleFormatCondition6.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
-        StyleFormatCondition6.Value1 = 0
-        StyleFormatCondition7.Appearance.BackColor = System.Drawing.Color.White
-        StyleFormatCondition7.Appearance.BackColor2 = System.Drawing.Color.White
-        StyleFormatCondition7.Appearance.ForeColor = System.Drawing.Color.White
-        StyleFormatCondition7.Appearance.Options.UseBackColor = True
-        StyleFormatCondition7.Appearance.Options.UseFont = True
-        StyleFormatCondition7.Appearance.Options.UseForeColor = True
-        StyleFormatCondition7.Column = Me.colSCAN_COUNT7
-        StyleFormatCondition7.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
-        StyleFormatCondition7.Value1 = 0
-        Me.AdvBandedGridView1.FormatConditions.AddRange(New DevExpress.XtraGrid.StyleFormatCondition() {StyleFormatCondition1, StyleFormatCondition2, StyleFormatCondition3, StyleFormatCondition4, StyleFormatCondition5, StyleFormatCondition6, StyleFormatCondition7})
-        Me.AdvBandedGridView1.GridControl = Me.GridControl2
-        Me.AdvBandedGridView1.Name = "AdvBandedGridView1"
-        Me.AdvBandedGridView1.OptionsBehavior.Editable = False
-        Me.AdvBandedGridView1.OptionsCustomization.AllowColumnMoving = False
-        Me.AdvBandedGridView1.OptionsCustomization.AllowFilter = False
-        Me.AdvBandedGridView1.OptionsCustomization.AllowGroup = False
-        Me.AdvBandedGridView1.OptionsPrint.AutoWidth = False
-        Me.AdvBandedGridView1.OptionsView.ShowGroupPanel = False
-        Me.AdvBandedGridView1.OptionsView.ShowIndicator = False
-        '
-        'GridBand1
-        '
-        Me.GridBand1.Caption = "พนักงาน"
-        Me.GridBand1.Columns.Add(Me.colPCODE)
-        Me.GridBand1.Columns.Add(Me.colPNAME)
+        Try
+            ' HDR=No makes OLE DB name the columns F1, F2 and so on, which the query below relies
+            ' on. IMEX=1 reads mixed-type columns as text. The ACE OLE DB 12.0 provider must be
+            ' installed on the machine.
+            objExcelConnection.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source= " & StrFilePath & ";Extended Properties=""Excel 8.0;HDR=No;IMEX=1"""
+            ' สังเกต Extended Properties=""Excel 8.0;HDR=Yes;IMEX=1   Extended Properties Excel บอกให้รู้ว่าใช้เวอร์ช่อนไหน Hdr = Yes คือ มีหัวคอลั่ม
+            ' Imex หมายถึง Import หรือ Export
+
+            ' objdt is ByRef, so the caller's table is replaced by a new one before the file is
+            ' opened. If opening or reading fails, a message box appears and objdt stays empty.
+            objdt = New DataTable
+            objExcelConnection.Open()
+
+            StrQuery = " SELECT F1 AS PCODE, F2 AS USER_ID, F3 AS USER_NAME, F4 AS DEPARTMENT, F5 AS EVENT_TIME " & vbCrLf _
+            & " " & vbTab & ", F6 AS SCAN_TIME1, F7 AS SCAN_TIME2, F8 AS SCAN_TIME3, F9 AS SCAN_TIME4 " & vbCrLf _
+            & " " & vbTab & ", F10 AS SCAN_TIME5, F11 AS SCAN_TIME6, F12 AS SCAN_TIME7, F13 AS SCAN_TIME8 " & vbCrLf _
+            & " " & vbTab & ", F14 AS SCAN_TIME9, F15 AS SCAN_TIME10, F16 AS SCAN_TIME11, F17 AS SCAN_TIME12 " & vbCrLf _
+            & " " & vbTab & ", F18 AS SCAN_TIME13, F19 AS SCAN_TIME14, F20 AS SCAN_TIME15, F21 AS SCAN_TIME16 " & vbCrLf _
+            & " " & vbTab & ", F22 AS SCAN_TIME17, F23 AS SCAN_TIME18, F24 AS SCAN_TIME19, F25 AS SCAN_TIME20 " & vbCrLf _
+            & " From [Sheet1$] "
+            objCommand = New OleDb.OleDbCommand(StrQuery, objExcelConnection)
+            objExcelDataAdapter = New OleDb.OleDbDataAdapter(objCommand)
+
+            objExcelDataAdapter.Fill(objdt)
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            objExcelConnection.Close()
+            objExcelConnection = Nothing
+            objExcelDataAdapter = Nothing
+            objCommand = Nothing
+        End Try
     End Sub
+
+    Private Sub TA01_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' This re-enables the menu entry for this screen once the form closes.
+        MainMenu.NavTA01.Enabled = True
+    End Sub
+
+    Private Sub TA01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        sqlconn.ConnectionString = GetSqlConnString()
+
+        TbxDATE.Text = THDateNow()
+
+        Dim table As DataTable = New DataTable
+        table.Columns.Add("STATUS_CODE")
+        table.Columns.Add("STATUS_NAME")
+        ' An empty STATUS_CODE stands for the normal status. Codes 17 and 18 are not in this list,
+        ' so stored rows with those codes show no name in the lookups.
+        table.Rows.Add(New String() {"", "ปกติ"})
+        table.Rows.Add(New String() {"1", "ลากิจ"})
+        table.Rows.Add(New String() {"2", "ลาป่วย"})
+        table.Rows.Add(New String() {"3", "ขาด"})
+        table.Rows.Add(New String() {"4", "พักงาน"})
+        table.Rows.Add(New String() {"5", "สาย"})
+        table.Rows.Add(New String() {"6", "ลืม"})
+        table.Rows.Add(New String() {"7", "ปนง."})
+        table.Rows.Add(New String() {"8", "เข้า รพ."})
+        table.Rows.Add(New String() {"9", "ลาคลอด"})
+        table.Rows.Add(New String() {"10", "อุปสมบท"})
+        table.Rows.Add(New String() {"11", "ทหาร"})
+        table.Rows.Add(New String() {"12", "พนักงานออก"})
+        table.Rows.Add(New String() {"13", "สแกนไม่ติด"})
+        table.Rows.Add(New String() {"14", "พักร้อน"})
+        table.Rows.Add(New String() {"15", "ไม่แจ้ง OT"})
+        table.Rows.Add(New String() {"16", "ปฏิบัติงานนอกสถานที่"})
+        table.Rows.Add(New String() {"19", "OT"})
+        table.Rows.Add(New String() {"20", "โอทีเที่ยง"})
+        table.Rows.Add(New String() {"99", "ABNORMAL"})
+
+        ' The same table feeds both the grid's lookup editor and the standalone lookup.
+        ResLueStatus.DataSource = table
+        GLueStatus.Properties.DataSource = table
+
+        ' A distance of 0 collapses the first panel of the split container when the form opens.
+        SplitContainer1.SplitterDistance = 0
+
+        ReportViewerMini1.InitReport(New TA01_Report)
+    End Sub
+
+    Private Sub BTbxExcelFile_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles BTbxExcelFile.ButtonClick
+        If e.Button Is BTbxExcelFile.Properties.Buttons(0) Then 'Find Button
+            If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BTbxExcelFile.Text = OpenFileDialog1.FileName
+                Call ReadExcelFile(BTbxExcelFile.Text.Trim, DataTable1)
+                If DataTable1.Rows.Count > 0 Then
+                    ' HDR=No loads the sheet's header line as the first data row, so it is dropped
+                    ' here. Delete only marks it Deleted, which is why later loops check RowState.
+                    DataTable1.Rows.Item(0).Delete()
+                End If
+
+                GridControl1.DataSource = DataTable1
+                ' The format string takes effect only when EVENT_TIME is loaded as a date value.
+                ' Text values are shown as read.
+                GridView1.Columns("EVENT_TIME").DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
+            End If
+        End If
+    End Sub
+
+    Private Sub BtnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImport.Click
+        Me.Cursor = Cursors.WaitCursor
+
+        Dim sDateTime As String
+        'ปรับ Data ก่อน Import
+        'DataTable1 คือ Temp ที่ Load Excel เข้ามา
+        'DataTable2 คือ Temp ที่สร้าง ไว้ Bind Grid
+        Try
+            Dim iCnt As Integer = 0
+            ' Clone copies the columns only. Matching rows are then copied in with ImportRow.
+            Dim data As DataTable = DataTable1.Clone
+
+            For Each row As DataRow In DataTable1.Rows
+                If row.RowState <> DataRowState.Deleted Then
+                    If row("EVENT_TIME").ToString <> "" Then
+                        sDateTime = row("EVENT_TIME").ToString
+
+                        ' A value that will not parse throws here, before the connection opens, so
+                        ' nothing reaches the database.
+                        Dim objDateTime As DateTime = DateTime.Parse(ThDate2DBDate(row("EVENT_TIME").ToString), New CultureInfo("en-US"))
+
+                        'Import เฉพาะวันที่ที่เลือกเท่านั้น
+                        Dim tmpDate As String = objDateTime.ToString("dd/MM/yyyy")
+                        ' This is a text comparison against the dd/MM/yyyy form, so TbxDATE must
+                        ' hold exactly that form or no row matches.
+                        If TbxDATE.Text.Trim = tmpDate Then
+                            data.ImportRow(row)
+                        End If
+                        ' Rows dated the day after the selected date are kept as well. One row
+                        ' cannot match both tests, so nothing is imported twice.
+                        If TbxDATE.Text.Trim = objDateTime.AddDays(-1).ToString("dd/MM/yyyy") Then
+                            data.ImportRow(row)
+                        End If
+                    End If
+                End If
+            Next
+
+            ' This sets every copied row to Unchanged before the send loop.
+            data.AcceptChanges()
+
+            'Import via SP 
+            sqlconn.Open()
+            Dim trans As SqlTransaction
+            ' Every row insert and the attendance calculation share this transaction. Commit is
+            ' reached only if all of them succeed, and otherwise nothing is committed.
+            trans = sqlconn.BeginTransaction
+
+            Dim cmd As SqlCommand = sqlconn.CreateCommand
+            cmd.Connection = sqlconn
+            cmd.Transaction = trans
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.CommandText = "[CS_IMPORT_AUTHEN_LOG]"
+            ' The branch is fixed at "1" here, in the calculation call and in the list query.
+            cmd.Parameters.AddWithValue("@p_BRANCH", "1")
+            cmd.Parameters.Add("@p_PCODE", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_USER_ID", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_USER_NAME", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_DEPARTMENT", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_EVENT_TIME", SqlDbType.DateTime)
+            cmd.Parameters.Add("@p_SCANTIME1", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME2", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME3", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME4", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME5", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME6", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME7", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME8", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME9", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME10", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME11", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME12", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME13", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME14", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME15", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME16", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME17", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME18", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME19", SqlDbType.VarChar)
+            cmd.Parameters.Add("@p_SCANTIME20", SqlDbType.VarChar)
+            ' The parameter set is built once, and the loop below overwrites the values for each
+            ' row.
+            cmd.Parameters.AddWithValue("@p_UPDATE_USER", LoginUser)
+
+            For Each row As DataRow In data.Rows
+                If row.RowState <> DataRowState.Deleted Then
+                    ' EVENT_TIME is parsed again here the same way as in the filter loop, so both
+                    ' agree on the date.
+                    Dim objDateTime As DateTime = DateTime.Parse(ThDate2DBDate(row("EVENT_TIME").ToString), New CultureInfo("en-US"))
+                    Dim tmpDate As String = objDateTime.ToString("dd/MM/yyyy")
+                    cmd.Parameters("@p_PCODE").Value = row("PCODE")
+                    cmd.Parameters("@p_USER_ID").Value = row("USER_ID")
+                    cmd.Parameters("@p_USER_NAME").Value = row("USER_NAME")
+                    cmd.Parameters("@p_DEPARTMENT").Value = row("DEPARTMENT")
+                    cmd.Parameters("@p_EVENT_TIME").Value = objDateTime
+                    ' Empty cells are sent as DBNull rather than as empty strings.
+                    cmd.Parameters("@p_SCANTIME1").Value = IIf(row("SCAN_TIME1").ToString = "", DBNull.Value, row("SCAN_TIME1"))
+                    cmd.Parameters("@p_SCANTIME2").Value = IIf(row("SCAN_TIME2").ToString = "", DBNull.Value, row("SCAN_TIME2"))
+                    cmd.Parameters("@p_SCANTIME3").Value = IIf(row("SCAN_TIME3").ToString = "", DBNull.Value, row("SCAN_TIME3"))
+                    cmd.Parameters("@p_SCANTIME4").Value = IIf(row("SCAN_TIME4").ToString = "", DBNull.Value, row("SCAN_TIME4"))
+                    cmd.Parameters("@p_SCANTIME5").Value = IIf(row("SCAN_TIME5").ToString = "", DBNull.Value, row("SCAN_TIME5"))
+                    cmd.Parameters("@p_SCANTIME6").Value = IIf(row("SCAN_TIME6").ToString = "", DBNull.Value, row("SCAN_TIME6"))
+                    cmd.Parameters("@p_SCANTIME7").Value = IIf(row("SCAN_TIME7").ToString = "", DBNull.Value, row("SCAN_TIME7"))
+                    cmd.Parameters("@p_SCANTIME8").Value = IIf(row("SCAN_TIME8").ToString = "", DBNull.Value, row("SCAN_TIME8"))
+                    cmd.Parameters("@p_SCANTIME9").Value = IIf(row("SCAN_TIME9").ToString = "", DBNull.Value, row("SCAN_TIME9"))
+                    cmd.Parameters("@p_SCANTIME10").Value = IIf(row("SCAN_TIME10").ToString = "", DBNull.Value, row("SCAN_TIME10"))
+                    cmd.Parameters("@p_SCANTIME11").Value = IIf(row("SCAN_TIME11").ToString = "", DBNull.Value, row("SCAN_TIME11"))
+                    cmd.Parameters("@p_SCANTIME12").Value = IIf(row("SCAN_TIME12").ToString = "", DBNull.Value, row("SCAN_TIME12"))
+                    cmd.Parameters("@p_SCANTIME13").Value = IIf(row("SCAN_TIME13").ToString = "", DBNull.Value, row("SCAN_TIME13"))
+                    cmd.Parameters("@p_SCANTIME14").Value = IIf(row("SCAN_TIME14").ToString = "", DBNull.Value, row("SCAN_TIME14"))
+                    cmd.Parameters("@p_SCANTIME15").Value = IIf(row("SCAN_TIME15").ToString = "", DBNull.Value, row("SCAN_TIME15"))
+                    cmd.Parameters("@p_SCANTIME16").Value = IIf(row("SCAN_TIME16").ToString = "", DBNull.Value, row("SCAN_TIME16"))
+                    cmd.Parameters("@p_SCANTIME17").Value = IIf(row("SCAN_TIME17").ToString = "", DBNull.Value, row("SCAN_TIME17"))
+                    cmd.Parameters("@p_SCANTIME18").Value = IIf(row("SCAN_TIME18").ToString = "", DBNull.Value, row("SCAN_TIME18"))
+                    cmd.Parameters("@p_SCANTIME19").Value = IIf(row("SCAN_TIME19").ToString = "", DBNull.Value, row("SCAN_TIME19"))
+                    cmd.Parameters("@p_SCANTIME20").Value = IIf(row("SCAN_TIME20").ToString = "", DBNull.Value, row("SCAN_TIME20"))
+
+                    cmd.ExecuteNonQuery()
+                    iCnt += 1
+                End If
+            Next
+
+            Dim da As SqlDataAdapter
+            da = New SqlDataAdapter
+            da.SelectCommand = sqlconn.CreateCommand
+            da.SelectCommand.Transaction = trans
+            da.SelectCommand.Connection = sqlconn
+            da.SelectCommand.CommandType = CommandType.StoredProcedure
+            da.SelectCommand.CommandText = "[CS_TIME_ATTENDANCE_EXEC]"
+            ' The calculation runs for the selected date only, although rows for the next day were
+            ' also sent.
+            da.SelectCommand.Parameters.AddWithValue("@PROCESS_DATE", ThDate2DBDate(TbxDATE.Text.Trim))
+            da.SelectCommand.Parameters.AddWithValue("@BRANCH", "1")
+            da.SelectCommand.Parameters.AddWithValue("@USER", LoginUser)
+
+            ' Fill appends to existing rows, so the table is cleared first to avoid mixing in old
+            ' results.
+            DataTable2.Clear()
+            da.Fill(DataTable2)
+
+            XtraTabControl1.SelectedTabPage = XtraTabPage2
+
+            ' DataTable2 is filled before this commit, so the grid shows results read inside the
+            ' transaction.
+            trans.Commit()
+            MsgBox("Import Completed. (Total " & iCnt & " rows)")
+
+        Catch ex As System.Exception
+            ' The cursor is reset before the message box so the box does not show a wait cursor.
+            ' Finally resets it again.
+            Me.Cursor = Cursors.Default
+            MsgBox(ex.Message)
+        Finally
+            Me.Cursor = Cursors.Default
+            ' Close also runs when Open failed. Closing an already closed connection raises no
+            ' error.
+            sqlconn.Close()
+        End Try
+    End Sub
+
+    Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear.Click
+        BTbxExcelFile.Text = ""
+        ' This clears the loaded spreadsheet rows but keeps their columns. The results grid is
+        ' left unchanged.
+        DataTable1.Clear()
+    End Sub
+
+    Private Sub BtnList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnList.Click
+        Try
+            ' The connection is not opened here. Fill opens a closed connection itself and closes
+            ' it again afterwards.
+            Dim da As SqlDataAdapter
+            da = New SqlDataAdapter
+            da.SelectCommand = sqlconn.CreateCommand
+            ' The LEFT JOIN keeps attendance rows with no employee record, which show when their
+            ' own BRANCH matches. Rows from another branch show when the employee's branch is
+            ' @BRANCH. Style 103 gives dd/mm/yyyy. Style 114 cut to 8 characters gives hh:mi:ss.
+            ' The OT column is NULL if any of the three OT hours is NULL.
+            da.SelectCommand.CommandText = " SELECT BRANCH, A.PCODE, A.PNAME, CONVERT(VARCHAR(10), SCAN_DATE, 103) SCAN_DATE " _
+             & " " & vbTab & ", CONVERT(VARCHAR(8), SCAN_TIME1, 114) SCAN_TIME1 " _
+             & " " & vbTab & ", SCAN_IO1, ISNULL(SCAN_COUNT1, 0) SCAN_COUNT1 " _
+             & " " & vbTab & ", CONVERT(VARCHAR(8), SCAN_TIME2, 114) SCAN_TIME2 " _
+             & " " & vbTab & ", SCAN_IO2, ISNULL(SCAN_COUNT2, 0) SCAN_COUNT2 " _
+             & " " & vbTab & ", CONVERT(VARCHAR(8), SCAN_TIME3, 114) SCAN_TIME3 " _
+             & " " & vbTab & ", SCAN_IO3, ISNULL(SCAN_COUNT3, 0) SCAN_COUNT3 " _
+             & " " & vbTab & ", CONVERT(VARCHAR(8), SCAN_TIME4, 114) SCAN_TIME4 " _
+             & " " & vbTab & ", SCAN_IO4, ISNULL(SCAN_COUNT4, 0) SCAN_COUNT4 " _
+             & " " & vbTab & ", CONVERT(VARCHAR(8), SCAN_TIME5, 114) SCAN_TIME5 " _
+             & " " & vbTab & ", SCAN_IO5, ISNULL(SCAN_COUNT5, 0) SCAN_COUNT5 " _
+             & " " & vbTab & ", CONVERT(VARCHAR(8), SCAN_TIME6, 114) SCAN_TIME6 " _
+             & " " & vbTab & ", SCAN_IO6, ISNULL(SCAN_COUNT6, 0) SCAN_COUNT6 " _
+             & " " & vbTab & ", CONVERT(VARCHAR(8), SCAN_TIME7, 114) SCAN_TIME7 " _
+             & " " & vbTab & ", SCAN_IO7, ISNULL(SCAN_COUNT7, 0) SCAN_COUNT7, NEXT_DAY_TIME " _
+             & " " & vbTab & ", SCANS, SHIFT, OT1_HOUR, OT2_HOUR, OT3_HOUR, OT_PLUS, OFF_HOUR, STATUS_CODE " _
+             & " " & vbTab & ", HOLIDAY_FLAG, REMARK, A.[USER_ID], A.UPDATE_TIME " & vbTab & ", OT1_HOUR+OT2_HOUR+OT3_HOUR OT " _
+             & " FROM CS_ATTENDANCE  A LEFT JOIN CS_EMPLOYEE E ON A.PCODE = E.PCODE " _
+             & " WHERE (BRANCH = @BRANCH OR E.EMPLOYEE_BRANCH = @BRANCH)  AND SCAN_DATE = @SCAN_DATE " _
+             & " ORDER BY A.PCODE "
+            da.SelectCommand.Parameters.AddWithValue("@BRANCH", "1")
+            da.SelectCommand.Parameters.AddWithValue("@SCAN_DATE", ThDate2DBDate(TbxDATE.Text.Trim))
+
+            DataTable2.Clear()
+            da.Fill(DataTable2)
+
+        Catch ex As System.Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub BtnClear2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear2.Click
+        ' This clears only the results grid and leaves the loaded spreadsheet rows in place.
+        DataTable2.Clear()
+    End Sub
+
 End Class

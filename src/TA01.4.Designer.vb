@@ -1,4 +1,0 @@
-Partial Class TA01
-    Inherits System.Windows.Forms.Form
-
-End Class
