@@ -130,9 +130,6 @@ Partial Public Class TA01
             If AdvBandedGridView1.FocusedRowHandle >= 0 Then
                 SplitContainer1.SplitterDistance = 85
 
-                Dim crow As DataRow
-                crow = DataTable2.Rows(AdvBandedGridView1.GetDataSourceRowIndex(AdvBandedGridView1.FocusedRowHandle))
-
                 ' Values are read through the view, so they follow the focused row even when the
                 ' grid is sorted or grouped. DBNull cells show as empty text.
                 GTbxPCODE.Text = AdvBandedGridView1.GetFocusedRowCellValue("PCODE").ToString

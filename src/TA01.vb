@@ -113,7 +113,6 @@ Partial Public Class TA01
     Private Sub BtnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImport.Click
         Me.Cursor = Cursors.WaitCursor
 
-        Dim sDateTime As String
         'ปรับ Data ก่อน Import
         'DataTable1 คือ Temp ที่ Load Excel เข้ามา
         'DataTable2 คือ Temp ที่สร้าง ไว้ Bind Grid
@@ -125,8 +124,6 @@ Partial Public Class TA01
             For Each row As DataRow In DataTable1.Rows
                 If row.RowState <> DataRowState.Deleted Then
                     If row("EVENT_TIME").ToString <> "" Then
-                        sDateTime = row("EVENT_TIME").ToString
-
                         ' A value that will not parse throws here, before the connection opens, so
                         ' nothing reaches the database.
                         Dim objDateTime As DateTime = DateTime.Parse(ThDate2DBDate(row("EVENT_TIME").ToString), New CultureInfo("en-US"))
@@ -198,7 +195,6 @@ Partial Public Class TA01
                     ' EVENT_TIME is parsed again here the same way as in the filter loop, so both
                     ' agree on the date.
                     Dim objDateTime As DateTime = DateTime.Parse(ThDate2DBDate(row("EVENT_TIME").ToString), New CultureInfo("en-US"))
-                    Dim tmpDate As String = objDateTime.ToString("dd/MM/yyyy")
                     cmd.Parameters("@p_PCODE").Value = row("PCODE")
                     cmd.Parameters("@p_USER_ID").Value = row("USER_ID")
                     cmd.Parameters("@p_USER_NAME").Value = row("USER_NAME")
