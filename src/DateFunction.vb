@@ -11,8 +11,8 @@ Public Module DateFunction
     ''' </summary>
     Public Function ThDate2DBDate(ByVal ThDate As String) As String
         Dim parts() As String = ThDate.Trim.Split(New Char() {" "c}, 2)
-        Dim d() As String = parts(0).Split("/"c)
-        Dim DBDate As String = String.Format("{0:0000}-{1:00}-{2:00}", CInt(d(2)) - 543, CInt(d(1)), CInt(d(0)))
+        Dim dateParts() As String = parts(0).Split("/"c)
+        Dim DBDate As String = String.Format("{0:0000}-{1:00}-{2:00}", CInt(dateParts(2)) - 543, CInt(dateParts(1)), CInt(dateParts(0)))
         If parts.Length > 1 Then DBDate &= " " & parts(1).Trim
         Return DBDate
     End Function

@@ -16,10 +16,10 @@ Partial Public Class TA01
         Try
             ' The column layout comes from the fields of AuthenticationLOG, so changing that
             ' record class changes the columns DT will have.
-            Dim testengine As New FileHelperEngine(GetType(AuthenticationLOG))
+            Dim engine As New FileHelperEngine(GetType(AuthenticationLOG))
             ' DT is assigned only after the whole file has been read. If reading throws, DT still
             ' holds whatever the caller passed in.
-            DT = testengine.ReadFileAsDT(CSVFile)
+            DT = engine.ReadFileAsDT(CSVFile)
         Catch ex As Exception
             ' Errors are shown and then swallowed. The caller gets no exception and no flag, so it
             ' can only tell a failure by DT being unchanged.

@@ -17,7 +17,7 @@ Partial Public Class TA01
                                 "from AUTHEN_EVENT_LOG  " & _
                                 "where CONVERT(varchar(10), EVENT_TIME, 20) = @DATE    " & _
                                 "and BRANCH = @BRANCH "
-            DataAdapter1.SelectCommand.Parameters.AddWithValue("@DATE", (DateFunction.ThDate2DBDate(TbxDATE.Text.Trim)))
+            DataAdapter1.SelectCommand.Parameters.AddWithValue("@DATE", DateFunction.ThDate2DBDate(TbxDATE.Text.Trim))
             DataAdapter1.SelectCommand.Parameters.AddWithValue("@BRANCH", "1")
             DataAdapter1.Fill(DataTable1)
 
@@ -48,7 +48,7 @@ Partial Public Class TA01
                                 "FROM CS_ATTENDANCE   " & _
                                 "WHERE BRANCH = @BRANCH and SCAN_DATE = @SCAN_DATE  " & _
                                 "ORDER BY PCODE "
-            DataAdapter2.SelectCommand.Parameters.AddWithValue("@SCAN_DATE", (DateFunction.ThDate2DBDate(TbxDATE.Text.Trim)))
+            DataAdapter2.SelectCommand.Parameters.AddWithValue("@SCAN_DATE", DateFunction.ThDate2DBDate(TbxDATE.Text.Trim))
             DataAdapter2.SelectCommand.Parameters.AddWithValue("@BRANCH", "1")
 
             DataAdapter2.Fill(DataTable2)
@@ -122,7 +122,7 @@ Partial Public Class TA01
                 DataAdapter1.SelectCommand.Connection = sqlconn
                 DataAdapter1.SelectCommand.CommandType = CommandType.StoredProcedure
                 DataAdapter1.SelectCommand.CommandText = "[CS_TIME_ATTENDANCE_EXEC]"
-                DataAdapter1.SelectCommand.Parameters.AddWithValue("@PROCESS_DATE", (DateFunction.ThDate2DBDate(TbxDATE.Text.Trim)))
+                DataAdapter1.SelectCommand.Parameters.AddWithValue("@PROCESS_DATE", DateFunction.ThDate2DBDate(TbxDATE.Text.Trim))
                 DataAdapter1.SelectCommand.Parameters.AddWithValue("@BRANCH", "1")
                 DataAdapter1.SelectCommand.Parameters.AddWithValue("@USER", Configuration.LoginUser)
                 ' Fill adds rows to what is already there, so the old rows are cleared first and
@@ -143,12 +143,12 @@ Partial Public Class TA01
     End Sub
 
     Private Sub GLueStatus_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GLueStatus.EditValueChanged
-        Dim d As Object = GLueStatus.EditValue
+        Dim statusCode As Object = GLueStatus.EditValue
         ' Statuses 1-4 and 7-11 set 8 off hours, 5 and 6 keep whatever was entered, and any other
         ' value resets it to 0.
-        If d = "1" OrElse d = "2" OrElse d = "3" OrElse d = "4" OrElse d = "7" OrElse d = "8" OrElse d = "9" OrElse d = "10" OrElse d = "11" Then
+        If statusCode = "1" OrElse statusCode = "2" OrElse statusCode = "3" OrElse statusCode = "4" OrElse statusCode = "7" OrElse statusCode = "8" OrElse statusCode = "9" OrElse statusCode = "10" OrElse statusCode = "11" Then
             GTbxOFF_HOUR.EditValue = 8.0
-        ElseIf d = "5" OrElse d = "6" Then
+        ElseIf statusCode = "5" OrElse statusCode = "6" Then
         Else
             GTbxOFF_HOUR.EditValue = 0.0
         End If
