@@ -18,51 +18,51 @@ Partial Public Class TA01
             Exit Sub
         End If
 
-        Dim drv As Object
+        Dim row As DataRow
         ' The grid row is only copied back when a data row is focused (group rows and the invalid
         ' handle -999999 are negative). The database update below runs either way.
         If AdvBandedGridView1.FocusedRowHandle >= 0 Then
 
             ' The row handle is a view position. GetDataSourceRowIndex maps it to the DataTable
             ' row, which can differ once the grid is sorted or filtered.
-            drv = DataTable2.Rows(AdvBandedGridView1.GetDataSourceRowIndex(AdvBandedGridView1.FocusedRowHandle))
+            row = DataTable2.Rows(AdvBandedGridView1.GetDataSourceRowIndex(AdvBandedGridView1.FocusedRowHandle))
 
             ' These column names must match the ones the grid is bound to. The database columns
             ' are set separately in the UPDATE below.
-            drv("SHIFT") = GTbxSHIFT.Text
-            drv("OT1_HOUR") = GlobalFunction.ParamText(GTbxOT1.Text)
-            drv("OT2_HOUR") = GlobalFunction.ParamText(GTbxOT2.Text)
-            drv("OT3_HOUR") = GlobalFunction.ParamText(GTbxOT3.Text)
-            drv("OT") = GlobalFunction.ParamText(GTbxOT_TOTAL.Text)
-            drv("OT_PLUS") = GlobalFunction.ParamText(GTbxOT_PLUS.Text)
-            drv("OFF_HOUR") = GlobalFunction.ParamText(GTbxOFF_HOUR.Text)
-            drv("STATUS_CODE") = GLueStatus.EditValue  'สถานะ
-            drv("REMARK") = GlobalFunction.ParamText(GTbxREMARK.Text)  'หมายเหตุ
+            row("SHIFT") = GTbxSHIFT.Text
+            row("OT1_HOUR") = GlobalFunction.ParamText(GTbxOT1.Text)
+            row("OT2_HOUR") = GlobalFunction.ParamText(GTbxOT2.Text)
+            row("OT3_HOUR") = GlobalFunction.ParamText(GTbxOT3.Text)
+            row("OT") = GlobalFunction.ParamText(GTbxOT_TOTAL.Text)
+            row("OT_PLUS") = GlobalFunction.ParamText(GTbxOT_PLUS.Text)
+            row("OFF_HOUR") = GlobalFunction.ParamText(GTbxOFF_HOUR.Text)
+            row("STATUS_CODE") = GLueStatus.EditValue  'สถานะ
+            row("REMARK") = GlobalFunction.ParamText(GTbxREMARK.Text)  'หมายเหตุ
 
-            drv("SCAN_TIME1") = GlobalFunction.ParamText(GTbxSCAN_TIME1.Text)
-            drv("SCAN_IO1") = GlobalFunction.ParamText(GTbxSCAN_IO1.Text)
-            drv("SCAN_TIME2") = GlobalFunction.ParamText(GTbxSCAN_TIME2.Text)
-            drv("SCAN_IO2") = GlobalFunction.ParamText(GTbxSCAN_IO2.Text)
-            drv("SCAN_TIME3") = GlobalFunction.ParamText(GTbxSCAN_TIME3.Text)
-            drv("SCAN_IO3") = GlobalFunction.ParamText(GTbxSCAN_IO3.Text)
-            drv("SCAN_TIME4") = GlobalFunction.ParamText(GTbxSCAN_TIME4.Text)
-            drv("SCAN_IO4") = GlobalFunction.ParamText(GTbxSCAN_IO4.Text)
-            drv("SCAN_TIME5") = GlobalFunction.ParamText(GTbxSCAN_TIME5.Text)
-            drv("SCAN_IO5") = GlobalFunction.ParamText(GTbxSCAN_IO5.Text)
-            drv("SCAN_TIME6") = GlobalFunction.ParamText(GTbxSCAN_TIME6.Text)
-            drv("SCAN_IO6") = GlobalFunction.ParamText(GTbxSCAN_IO6.Text)
-            drv("SCAN_TIME7") = GlobalFunction.ParamText(GTbxSCAN_TIME7.Text)
-            drv("SCAN_IO7") = GlobalFunction.ParamText(GTbxSCAN_IO7.Text)
+            row("SCAN_TIME1") = GlobalFunction.ParamText(GTbxSCAN_TIME1.Text)
+            row("SCAN_IO1") = GlobalFunction.ParamText(GTbxSCAN_IO1.Text)
+            row("SCAN_TIME2") = GlobalFunction.ParamText(GTbxSCAN_TIME2.Text)
+            row("SCAN_IO2") = GlobalFunction.ParamText(GTbxSCAN_IO2.Text)
+            row("SCAN_TIME3") = GlobalFunction.ParamText(GTbxSCAN_TIME3.Text)
+            row("SCAN_IO3") = GlobalFunction.ParamText(GTbxSCAN_IO3.Text)
+            row("SCAN_TIME4") = GlobalFunction.ParamText(GTbxSCAN_TIME4.Text)
+            row("SCAN_IO4") = GlobalFunction.ParamText(GTbxSCAN_IO4.Text)
+            row("SCAN_TIME5") = GlobalFunction.ParamText(GTbxSCAN_TIME5.Text)
+            row("SCAN_IO5") = GlobalFunction.ParamText(GTbxSCAN_IO5.Text)
+            row("SCAN_TIME6") = GlobalFunction.ParamText(GTbxSCAN_TIME6.Text)
+            row("SCAN_IO6") = GlobalFunction.ParamText(GTbxSCAN_IO6.Text)
+            row("SCAN_TIME7") = GlobalFunction.ParamText(GTbxSCAN_TIME7.Text)
+            row("SCAN_IO7") = GlobalFunction.ParamText(GTbxSCAN_IO7.Text)
 
             ' A blank count is put in the grid row as 0. The matching database parameter further
             ' down sends NULL instead.
-            drv("SCAN_COUNT1") = IIf(Tbxcount1.Text.Trim = "", 0, Tbxcount1.Text.Trim)
-            drv("SCAN_COUNT2") = IIf(Tbxcount2.Text.Trim = "", 0, Tbxcount2.Text.Trim)
-            drv("SCAN_COUNT3") = IIf(Tbxcount3.Text.Trim = "", 0, Tbxcount3.Text.Trim)
-            drv("SCAN_COUNT4") = IIf(Tbxcount4.Text.Trim = "", 0, Tbxcount4.Text.Trim)
-            drv("SCAN_COUNT5") = IIf(Tbxcount5.Text.Trim = "", 0, Tbxcount5.Text.Trim)
-            drv("SCAN_COUNT6") = IIf(Tbxcount6.Text.Trim = "", 0, Tbxcount6.Text.Trim)
-            drv("SCAN_COUNT7") = IIf(Tbxcount7.Text.Trim = "", 0, Tbxcount7.Text.Trim)
+            row("SCAN_COUNT1") = IIf(Tbxcount1.Text.Trim = "", 0, Tbxcount1.Text.Trim)
+            row("SCAN_COUNT2") = IIf(Tbxcount2.Text.Trim = "", 0, Tbxcount2.Text.Trim)
+            row("SCAN_COUNT3") = IIf(Tbxcount3.Text.Trim = "", 0, Tbxcount3.Text.Trim)
+            row("SCAN_COUNT4") = IIf(Tbxcount4.Text.Trim = "", 0, Tbxcount4.Text.Trim)
+            row("SCAN_COUNT5") = IIf(Tbxcount5.Text.Trim = "", 0, Tbxcount5.Text.Trim)
+            row("SCAN_COUNT6") = IIf(Tbxcount6.Text.Trim = "", 0, Tbxcount6.Text.Trim)
+            row("SCAN_COUNT7") = IIf(Tbxcount7.Text.Trim = "", 0, Tbxcount7.Text.Trim)
 
             ' Collapses Panel1 of the splitter to zero size once the row has been copied.
             SplitContainer1.SplitterDistance = 0
